@@ -1,0 +1,64 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents timer_life As System.Windows.Forms.Timer
+    Public WithEvents timer_letturaparametri As System.Windows.Forms.Timer
+    Public WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Public WithEvents timer_background As System.Windows.Forms.Timer
+    Friend WithEvents Parametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Valore As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gv_liestaerrorilabelparametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents pn_pagine_vales As System.Windows.Forms.Panel
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents gv_vales As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lb_coppia As System.Windows.Forms.Label
+    Friend WithEvents pn_freccia As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents lb_valorefrecciaposizione As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pn_pulsanti_vales As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents lb_valorecoppia As System.Windows.Forms.Label
+    Friend WithEvents gv_paginasimulazioni_pulsanti As System.Windows.Forms.DataGridView
+    Friend WithEvents bt_selezionaauto_connessioni As System.Windows.Forms.Button
+    Friend WithEvents pn_seleziona_scheda As System.Windows.Forms.Panel
+    Friend WithEvents bt_richiediscehda As System.Windows.Forms.Button
+    Friend WithEvents pn_paginaselezioneschede_sistema As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents li_elencoschede As System.Windows.Forms.ListBox
+    Friend WithEvents pn_displayscheda As System.Windows.Forms.Panel
+    Friend WithEvents bt_displayscheda_allegati As System.Windows.Forms.Button
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents lb_identificazione_impianto As System.Windows.Forms.Label
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewButtonColumn1 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewButtonColumn2 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents DataGridViewButtonColumn3 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents pn_pagine_pulsanti As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents pn_connessioni_strumento As System.Windows.Forms.Panel
+    Friend WithEvents web_browser_connettore As System.Windows.Forms.WebBrowser
+    Friend WithEvents lb_titolo_connettore As System.Windows.Forms.Label
+    Friend WithEvents dp_connettori As System.Windows.Forms.ComboBox
+    Friend WithEvents bt_close_panel_connettori As System.Windows.Forms.Button
+    Friend WithEvents treeview_ticket_sistema As System.Windows.Forms.TreeView
+    Friend WithEvents bt_selezionaauto_apriticket As System.Windows.Forms.Button
+    Friend WithEvents bt_selezionaauto_sfogliafile As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents pn_boxidentificativi As System.Windows.Forms.Panel
+    Friend WithEvents bt_close_identificativi As System.Windows.Forms.Button
+    Friend WithEvents WebBrowser_descrizioneidentificativo As System.Windows.Forms.WebBrowser
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents bt_selezionaauto_marca As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents bt_selezionaauto_modello As System.Windows.Forms.Button
+    Friend WithEvents bt_selezionaauto_motorizzazione As System.Windows.Forms.Button
+    Friend WithEvents bt_selezionaauto_codicemotore As System.Windows.Forms.Button
+    Friend WithEvents bt_Selezionauato_sistema As System.Windows.Forms.Button
+
+End Class
