@@ -565,6 +565,16 @@ Partial Public Class MainForm
 
     End Sub
 
+    ''' <summary>
+    ''' Shows a polled Vales value in the value box of its base function, decoded by the rules as
+    ''' caricaconfigurazione_vales does on load. A function without a box is skipped.
+    ''' </summary>
+    Public Sub visualizza_vales(ByVal id_funzione As String, ByVal dr_current As DataRow, ByVal risposta_pulita As String, ByVal risposta As String)
+        Dim text_box_vales As TextBox = Controls.Find(get_funzioneTofunzionebase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase")), True).OfType(Of TextBox).FirstOrDefault
+        If IsNothing(text_box_vales) Then Exit Sub
+        text_box_vales.Text = applica_regole(risposta_pulita, ds_configurazione, id_funzione, dr_current("comando_id"), risposta, Nothing, dt_ripetitivi, Nothing, Nothing)
+    End Sub
+
     Public Sub posizione_freccia(ByVal valore As Double)
 
         Dim posizione_base As Integer = 400

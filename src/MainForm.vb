@@ -5,4 +5,7 @@ Partial Public Class MainForm
     'Richiesto da Progettazione Windows Form
     Private components As System.ComponentModel.IContainer
 
+    'Delegato senza parametri per eseguire codice sul thread della UI con Invoke
+    Public Delegate Sub UiCallback()
+
 End Class

@@ -27,8 +27,8 @@ Public Class box_messaggio
         Timer1.Stop()
         Timer1.Interval = 1
 
-        My.Forms.main.Show()
-        My.Forms.main.Focus()
+        My.Forms.MainForm.Show()
+        My.Forms.MainForm.Focus()
 
     End Sub
 End Class

@@ -319,7 +319,7 @@ Public Class generale
     ''' numeric text. Starting t stops t_disattivare so the two timers don't run together. Passing
     ''' Nothing skips the stop.
     ''' </summary>
-    Public Shared Sub attiva_background(ByVal timeout As String, ByRef t As System.Windows.Forms.Timer, ByRef t_disattivare As System.Windows.Forms.Timer)
+    Public Shared Sub attiva_background(ByVal timeout As String, ByRef t As System.Windows.Forms.Timer, Optional ByRef t_disattivare As System.Windows.Forms.Timer = Nothing)
 
 
         If timeout = 0 Then
@@ -336,7 +336,7 @@ Public Class generale
     ''' Reverse of attiva_background: stop t, pause 50 ms on the calling thread, then start
     ''' t_disattivare if one is given.
     ''' </summary>
-    Public Shared Sub disattiva_background(ByRef t As System.Windows.Forms.Timer, ByRef t_disattivare As System.Windows.Forms.Timer)
+    Public Shared Sub disattiva_background(ByRef t As System.Windows.Forms.Timer, Optional ByRef t_disattivare As System.Windows.Forms.Timer = Nothing)
 
         t.Stop()
         Thread.Sleep(50)

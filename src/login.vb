@@ -29,7 +29,7 @@ Public Class login
                                 box_messaggio.lb_messaggio.Text = "Codice promozione abilitato: " & vbNewLine & rw("descrizione").ToString
                                 box_messaggio.ShowDialog()
                                 Me.Hide()
-                                main.Show()
+                                MainForm.Show()
                             Case False
                                 box_messaggio.ProgressBar1.Visible = False
                                 box_messaggio.lb_messaggio.Text = "Codice promozione non valido"
@@ -40,7 +40,7 @@ Public Class login
 
                 Else
                     Me.Hide()
-                    main.Show()
+                    MainForm.Show()
 
 
                 End If

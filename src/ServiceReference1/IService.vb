@@ -1,4 +1,4 @@
-Namespace ServiceReference1
+Namespace Global.WorkshopClient.ServiceReference1
     
     ''' <summary>
     ''' This interface is the wire contract for every call to the remote service. Its Action strings

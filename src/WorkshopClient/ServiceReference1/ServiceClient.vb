@@ -39,11 +39,15 @@ Namespace Global.WorkshopClient.ServiceReference1
             Return MyBase.Channel.GetTipoVeicolo(utente, password)
         End Function
         
-        Public ReadOnly Property isconnected() As Boolean Implements WorkshopClient.ServiceReference1.IService.isconnected
+        Public ReadOnly Property isconnected() As Boolean
             Get
-                Return MyBase.Channel.isconnected
+                Return MyBase.Channel.get_isconnected
             End Get
         End Property
+        
+        Private Function IService_get_isconnected() As Boolean Implements WorkshopClient.ServiceReference1.IService.get_isconnected
+            Return isconnected
+        End Function
         
         Public Function GetMarca(ByVal value As Integer, ByVal utente As String, ByVal password As String) As System.Data.DataSet Implements WorkshopClient.ServiceReference1.IService.GetMarca
             Return MyBase.Channel.GetMarca(value, utente, password)
