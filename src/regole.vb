@@ -43,7 +43,7 @@ Public Class regole
         Return numero.ToString
     End Function
 
-    'La posizione con segno dei byte indicati da range "inizio;lunghezza": ("0A0BFFCE", "2;2") dà "-50"
+    'La posizione con segno dei byte indicati da range "inizio;lunghezza" in cifre: ("0A0BFFCE", "4;4") dà "-50"
     Public Shared Function PosizioneHexRange(ByVal valore As String, ByVal range As String) As String
         Return PosizioneHex(generale.componi_string_range(valore, range))
     End Function
@@ -62,14 +62,14 @@ Public Class regole
         Return ((numero - Val(offset)) * Val(fattore)).ToString
     End Function
 
-    'Posizione dei sensori Delphi 3: posizione con segno dei byte del range "inizio;lunghezza" * fattore: ("00FFCE", "1;2", "0.5") dà "-25"
+    'Posizione dei sensori Delphi 3: posizione con segno delle cifre del range "inizio;lunghezza" * fattore: ("00FFCE", "2;4", "0.5") dà "-25"
     Public Shared Function PosizioneHexdelphi3(ByVal valore As String, ByVal range As String, ByVal fattore As String) As String
         Dim posizione As String = PosizioneHexRange(valore, range)
         If Not IsNumeric(posizione) Then Return posizione
         Return (CLng(posizione) * Val(fattore)).ToString
     End Function
 
-    'Nelle formule combinate: la posizione con segno dei byte del range "inizio;lunghezza"
+    'Nelle formule combinate: la posizione con segno delle cifre del range "inizio;lunghezza"
     Public Shared Function posizione_range_byte_hex(ByVal valore As String, ByVal range As String) As String
         Return PosizioneHexRange(valore, range)
     End Function
