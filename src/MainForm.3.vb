@@ -15,8 +15,7 @@ Partial Public Class MainForm
 
     Private Sub carica_pannello_selezionaauto()
         
-        ' The selection state is reset only when arriving from a different panel. For STRUMENTI
-        ' that panel is the instrument one, and TICKET never resets it.
+        ' The selection state is reset only when arriving from a different panel.
         Select Case variabili.tipo_servizio
             Case generale.tipo_servizio.BANCADATI
                 If variabili.panel_precedente <> generale.tipo_panel.SELEZIOANA_AUTO Then
@@ -27,10 +26,13 @@ Partial Public Class MainForm
                     variabili.stato_selezionaauto = 0
                 End If
             Case generale.tipo_servizio.STRUMENTI
-                If variabili.panel_precedente <> generale.tipo_panel.SELEZIONA_STRUMENTO Then
+                If variabili.panel_precedente <> generale.tipo_panel.SELEZIOANA_AUTO Then
                     variabili.stato_selezionaauto = 0
                 End If
             Case generale.tipo_servizio.TICKET
+                If variabili.panel_precedente <> generale.tipo_panel.SELEZIOANA_AUTO Then
+                    variabili.stato_selezionaauto = 0
+                End If
         End Select
         ' Returning from the selection panel itself keeps the buttons and the loaded makes as they
         ' are.

@@ -12,6 +12,9 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Public Sub New()
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            ' Under Mono a service call made on the UI thread can wait out its whole timeout when
+            ' the thread has a Windows Forms synchronization context; the program uses none.
+            Global.System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
             Me.IsSingleInstance = False
             Me.EnableVisualStyles = True
             Me.SaveMySettingsOnExit = True

@@ -1,0 +1,95 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs a test body on a UI thread of its own (so the program's default form instances are new
+' for each test) and answers each modal dialog the program opens, keeping its text.
+Public Class Interfaccia
+    Public Shared Messaggi As New List(Of String)
+    Public Shared Risposta As DialogResult = DialogResult.OK
+
+    ' As the program's start does (My Project/Application.Designer.vb).
+    Shared Sub New()
+        WindowsFormsSynchronizationContext.AutoInstall = False
+    End Sub
+
+    Public Shared Sub Esegui(corpo As Action)
+        Dim errore As Exception = Nothing
+        Messaggi.Clear()
+        Risposta = DialogResult.OK
+        Dim t As New Thread(Sub()
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+                                AddHandler timer.Tick, AddressOf RispondiDialoghi
+                                timer.Start()
+                                Try
+                                    corpo()
+                                Catch ex As Exception
+                                    errore = ex
+                                End Try
+                                timer.Stop()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    f.Dispose()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If errore IsNot Nothing Then Throw New Exception(errore.ToString)
+    End Sub
+
+    Private Shared Sub RispondiDialoghi(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.Modal Then
+                Messaggi.Add(Testo(f))
+                f.DialogResult = Risposta
+            End If
+        Next
+    End Sub
+
+    ' The message of a box: box_messaggio's label, or the text a MessageBox shows.
+    Private Shared Function Testo(f As Form) As String
+        Dim box = TryCast(f, box_messaggio)
+        If box IsNot Nothing Then Return box.lb_messaggio.Text
+        For Each campo In f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If campo.FieldType Is GetType(String) AndAlso campo.Name.ToLower.Contains("text") Then Return CStr(campo.GetValue(f))
+        Next
+        Return f.Text
+    End Function
+
+    ' Lets the queued window events (Shown, redraws) run.
+    Public Shared Sub Attendi(Optional millisecondi As Integer = 300)
+        Dim fine = DateTime.Now.AddMilliseconds(millisecondi)
+        Do While DateTime.Now < fine
+            Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ' Calls one of the program's own event handlers, private ones included.
+    Public Shared Sub Gestore(oggetto As Object, nome As String, Optional e As EventArgs = Nothing)
+        oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, New Object() {oggetto, If(e, EventArgs.Empty)})
+    End Sub
+End Class
+
+' Stops the service stand-in while in use, as when the service can't be reached; stubs/run.sh
+' starts it again, and Dispose waits until it answers.
+Public Class ServizioSpento
+    Implements IDisposable
+    Private ReadOnly pid As String = IO.Path.Combine(Environment.GetEnvironmentVariable("ZENROVEX_STUB_STATE"), "servizio.pid")
+
+    Public Sub New()
+        Dim id = IO.File.ReadAllText(pid)
+        IO.File.Delete(pid)
+        Process.Start("kill", "-9 " & id).WaitForExit()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim fine = DateTime.Now.AddSeconds(60)
+        Do Until IO.File.Exists(pid) OrElse DateTime.Now > fine
+            Threading.Thread.Sleep(200)
+        Loop
+        Threading.Thread.Sleep(500)
+    End Sub
+End Class
