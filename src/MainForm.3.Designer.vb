@@ -511,7 +511,6 @@ Partial Class MainForm
         Me.dp_connettori.Margin = New System.Windows.Forms.Padding(6)
         Me.dp_connettori.Name = "dp_connettori"
         Me.dp_connettori.Size = New System.Drawing.Size(521, 30)
-        Me.dp_connettori.Sorted = True
         Me.dp_connettori.TabIndex = 13
         Me.dp_connettori.ValueMember = "id"
         '

@@ -1704,6 +1704,8 @@ Public Class generale
 
         End Try
         If Not controllo Then
+            box_messaggio.ProgressBar1.Visible = False
+            box_messaggio.lb_messaggio.Text = "Strumento non collegato"
             box_messaggio.ShowDialog()
         End If
         s.Dispose()
