@@ -429,7 +429,7 @@ Partial Public Class MainForm
                 bt_pannelloutente_strumenti.BackColor = Color.FromArgb(255, 197, 99)
                 Call carica_pannelloutente_strumenti()
             Case tipo_pannelloutente.PANNELLOUTENTE_ORDINI
-                pn_pannelloutente_ordini.Visible = True
+                pn_pannelloutente_fatture.Visible = True
                 bt_pannelloutente_ordini.BackColor = Color.FromArgb(255, 197, 99)
                 Call carica_pannelloutente_ordini()
             Case tipo_pannelloutente.PANNELLOUTENTE_DOWNLOAD

@@ -56,6 +56,8 @@ Partial Public Class MainForm
             variabili.dt_elencoschede.Rows.Clear()
         End If
         pn_paginaselezioneschede_sistema.Controls.Clear()
+        variabili.id_Selezionaauto_sistema = 0
+        variabili.id_Selezionaauto_impianto = 0
         Select Case variabili.tipo_servizio
             Case generale.tipo_servizio.BANCADATI
                 variabili.dt_Categoria = generale.get_bancadaticategoria
@@ -79,6 +81,9 @@ Partial Public Class MainForm
                 ' The "_" before the index is what comboBox_SelectedIndexChanged splits on to find
                 ' the level.
                 combo.Name = "combobox_" & _comboIndex
+                ' Added to the panel before binding: Mono's ComboBox leaves a list bound before
+                ' it has a parent empty.
+                pn_paginaselezioneschede_sistema.Controls.Add(combo)
                 combo.DataSource = dtTemp
                 combo.DisplayMember = "nome"
                 combo.ValueMember = "id"
@@ -89,7 +94,6 @@ Partial Public Class MainForm
                 ' SelectionChangeCommitted fires only on a user choice, not when DataSource is
                 ' assigned, so binding does not cascade.
                 AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
-                pn_paginaselezioneschede_sistema.Controls.Add(combo)
                 _comboIndex += 1
                 datab_elenco_bancadati()
             Case generale.tipo_servizio.ANOMALIE
@@ -108,6 +112,7 @@ Partial Public Class MainForm
                 combo.DrawMode = Windows.Forms.DrawMode.Normal
                 combo.Font = New System.Drawing.Font("Arial", 10)
                 combo.Name = "combobox_" & _comboIndex
+                pn_paginaselezioneschede_sistema.Controls.Add(combo)
                 combo.DataSource = dtTemp
                 combo.DisplayMember = "nome"
                 combo.ValueMember = "id"
@@ -116,7 +121,6 @@ Partial Public Class MainForm
                 combo.Visible = True
                 combo.Location = New Point(20, 220)
                 AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
-                pn_paginaselezioneschede_sistema.Controls.Add(combo)
                 _comboIndex += 1
                 datab_elenco_anomalie()
         End Select
@@ -192,6 +196,7 @@ Partial Public Class MainForm
         Dim dt As DataTable = dv.ToTable
         Me.SuspendLayout()
         treeview_ticket_sistema.CheckBoxes = True
+        treeview_ticket_sistema.Nodes.Clear()
 
         Dim childNode As TreeNode
         Dim i As Integer
@@ -455,8 +460,7 @@ Partial Public Class MainForm
         dt = dv.ToTable
         variabili.current_id_categoria = c.SelectedValue
 
-        ' A new level is added and the list refreshed only when the selected category has
-        ' children.
+        ' A new level is added only when the selected category has children.
         If dt.Rows.Count > 0 Then
 
             Dim combo As New ComboBox
@@ -480,30 +484,31 @@ Partial Public Class MainForm
             combo.Location = New Point(c.Location.X + c.Width + 10, 220)
             AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
             pn_paginaselezioneschede_sistema.Controls.Add(combo)
-            Select Case variabili.tipo_servizio
-                Case generale.tipo_servizio.BANCADATI
-                    ' The query runs with the previous system id, because id_Selezionaauto_sistema
-                    ' is overwritten only after it. The selected category goes in the fifth
-                    ' argument.
-                    variabili.dt_elencoschede = generale.get_bancadati(variabili.id_selezionaauto_marca, variabili.id_selezionaauto_modello, variabili.id_selezionaauto_motorizzazione, variabili.id_selezionaauto_codicemotore, c.SelectedValue, variabili.id_Selezionaauto_sistema, variabili.id_Selezionaauto_impianto)
-                Case generale.tipo_servizio.ANOMALIE
-                    variabili.dt_elencoschede = generale.get_anomalie(variabili.id_selezionaauto_marca, variabili.id_selezionaauto_modello, variabili.id_selezionaauto_motorizzazione, variabili.id_selezionaauto_codicemotore, c.SelectedValue, variabili.id_Selezionaauto_sistema)
-            End Select
-            ' Stores the selected category as the current system for later queries and for the
-            ' plant lookup below.
-            variabili.id_Selezionaauto_sistema = c.SelectedValue
-            li_elencoschede.DataSource = variabili.dt_elencoschede
 
         End If
+        Select Case variabili.tipo_servizio
+            Case generale.tipo_servizio.BANCADATI
+                ' The selected category goes in the fifth argument.
+                variabili.dt_elencoschede = generale.get_bancadati(variabili.id_selezionaauto_marca, variabili.id_selezionaauto_modello, variabili.id_selezionaauto_motorizzazione, variabili.id_selezionaauto_codicemotore, c.SelectedValue, variabili.id_Selezionaauto_sistema, variabili.id_Selezionaauto_impianto)
+            Case generale.tipo_servizio.ANOMALIE
+                ' Stores the selected system for later queries and for the plant lookup below; a
+                ' new system starts again from all its plants.
+                variabili.id_Selezionaauto_sistema = c.SelectedValue
+                variabili.id_Selezionaauto_impianto = 0
+                variabili.dt_elencoschede = generale.get_anomalie(variabili.id_selezionaauto_marca, variabili.id_selezionaauto_modello, variabili.id_selezionaauto_motorizzazione, variabili.id_selezionaauto_codicemotore, variabili.id_Selezionaauto_sistema, variabili.id_Selezionaauto_impianto)
+        End Select
+        li_elencoschede.DataSource = variabili.dt_elencoschede
         If variabili.tipo_servizio = generale.tipo_servizio.ANOMALIE Then
             Dim dt_impianto As New DataTable
             dt_impianto = generale.get_impianto_codicemotoresistema(variabili.id_selezionaauto_codicemotore, variabili.id_Selezionaauto_sistema)
-            Dim row As DataRow = variabili.dt_Categoria.NewRow
+            Dim row As DataRow = dt_impianto.NewRow
             row("id") = 0
             row("nome") = "***Tutti***"
-            variabili.dt_Categoria.Rows.InsertAt(row, 0)
+            dt_impianto.Rows.InsertAt(row, 0)
             If dt_impianto.Rows.Count > 0 Then
                 dp_selezionascheda_impianto.Visible = True
+                dp_selezionascheda_impianto.DisplayMember = "nome"
+                dp_selezionascheda_impianto.ValueMember = "id"
                 dp_selezionascheda_impianto.DataSource = dt_impianto
             Else
                 dp_selezionascheda_impianto.Visible = True
@@ -538,5 +543,12 @@ Partial Public Class MainForm
         ' The background timer is left disabled after the pages are built.
         generale.disattiva_background(timer_background)
         lb_titolo_selezione.Text = variabili.nome_selezionaauto_marca & " / " & variabili.nome_selezionaauto_modello & " / " & variabili.nome_selezionaauto_motorizzazione & " / " & variabili.nome_selezionaauto_codicemotore & " / " & variabili.nome_Selezionaauto_sistema & " / " & variabili.nome_Selezionaauto_impianto
+        ' The diagnosis log starts here, with the connector chosen in dp_connettori; the pages
+        ' append to it through Scrivi_log.
+        Dim nome_strumento As String = ""
+        For Each row As DataRow In dt_strumenti.Rows
+            If row("id_strumento").ToString = variabili.id_strumento Then nome_strumento = row("nome").ToString
+        Next
+        generale.crea_log(nome_strumento, variabili.nome_selezionaauto_marca, variabili.nome_selezionaauto_modello, variabili.nome_selezionaauto_motorizzazione, variabili.nome_selezionaauto_codicemotore, variabili.nome_Selezionaauto_impianto, dp_connettori.Text)
     End Sub
 End Class

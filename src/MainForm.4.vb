@@ -225,7 +225,7 @@ Partial Public Class MainForm
             Dim drrisposta As DataRow = dtrisposta.AsEnumerable.Last
 
             pippo = pulisci_stringa_risposta(drrisposta("comando_id"), rigafunzione("funzione"), dsmisto.Tables("funzioni_comandi_bonifica"), drrisposta("risposta").ToString)
-            pippo = applica_regole(pippo, ds_configurazione, debug_id_funzione, drrisposta("comando_id"), drrisposta("risposta").ToString, dssimula, Nothing, dtrisposta, dt_rispostaform)
+            pippo = applica_regole(pippo, ds_configurazione, rigafunzione("funzione"), drrisposta("comando_id"), drrisposta("risposta").ToString, dssimula, Nothing, dtrisposta, dt_rispostaform)
             'trova il valore corrispondenfte nella rispostae lo pianta nella riga corrispondente alla funzione.
             dt_funzione_incorso.Rows.Find(get_funzioneTofunzionebase(rigafunzione("funzione"), dsmisto.Tables("rel_funzione_funzionebase")))("valore") = pippo
         Next
@@ -275,11 +275,9 @@ Partial Public Class MainForm
             ' The cleaned reply goes to trova_guasti directly, without applica_regole.
             trova_guasti(risposta)
 
-            ' The error grid is hidden when check_acqusitataonly returns False for this base
+            ' The error grid is shown only when check_acqusitataonly returns True for this base
             ' function.
-            If check_acqusitataonly(get_funzioneTofunzionebase(id_elimina_errori, ds_configurazione.Tables("rel_funzione_funzionebase"))) = False Then
-                gv_listaerrori.Visible = False
-            End If
+            gv_listaerrori.Visible = check_acqusitataonly(get_funzioneTofunzionebase(id_elimina_errori, ds_configurazione.Tables("rel_funzione_funzionebase")))
 
         End If
         ' The background timer is restarted even when the errors function was not sent.

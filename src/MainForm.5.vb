@@ -160,6 +160,8 @@ Partial Public Class MainForm
 
                 Case 1
 
+                    AddNewTextBox(myRow("nome"), myRow("id"), pn_pulsanti_vales, posizione)
+
             End Select
 
         Next
@@ -473,7 +475,7 @@ Partial Public Class MainForm
 
                 Next
 
-            Case generale.tipo_pagina.PAGINA_SIMULA
+            Case generale.tipo_pagina.PAGINA_SIMULA, generale.tipo_pagina.PAGINA_CONFIGURAZIONI, generale.tipo_pagina.PAGINA_ATTUATORI
 
                 Dim textbox_current As New TextBox
 
@@ -492,7 +494,7 @@ Partial Public Class MainForm
 
                         risposta_pulita_current = applica_regole(dr_current("comando").ToString, ds_configurazione, dr_current("funzione"), dr_current("comando_id"), risposta_str_current, Nothing, dt_ripetitivi, Nothing, Nothing)
 
-                        datagridview_settextbox(gv_paginasimulazioni_pulsanti, "valore", risposta_pulita_current, get_funzioneTofunzionebase(debug_id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase")))
+                        datagridview_settextbox(If(pagina_current = generale.tipo_pagina.PAGINA_CONFIGURAZIONI, gv_paginaconfigurazioni_pulsanti, If(pagina_current = generale.tipo_pagina.PAGINA_ATTUATORI, gv_paginaattuatori_pulsanti, gv_paginasimulazioni_pulsanti)), "valore", risposta_pulita_current, get_funzioneTofunzionebase(debug_id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase")))
                     Else
 
                     End If

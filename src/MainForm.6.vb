@@ -477,6 +477,20 @@ Partial Public Class MainForm
   Private Sub bt_pannelloutente_formazione_Click(sender As Object, e As System.EventArgs) Handles bt_pannelloutente_formazione.Click
     Call set_pagine_pannelloutente(generale.tipo_pannelloutente.PANNELLOUTENTE_FORMAZIONE)
   End Sub
+
+  Private Sub Button1_Click(sender As Object, e As System.EventArgs) Handles Button1.Click
+    If InputTextBox.Text <> My.Settings.password Then
+      MsgBox("La vecchia password non è corretta")
+    ElseIf TextBox4.Text <> TextBox5.Text Then
+      MsgBox("Le nuove password non coincidono")
+    ElseIf pannello_utente.get_pannelloutente_cambiopw(TextBox4.Text) Then
+      My.MySettings.Default.password = TextBox4.Text
+      My.MySettings.Default.Save()
+      MsgBox("Password cambiata con successo")
+    Else
+      MsgBox("Password non cambiata")
+    End If
+  End Sub
   Public Sub carica_pannelloutente_datianagrafici()
     Dim dt As New DataTable
     Dim rw As DataRow
@@ -543,7 +557,8 @@ Partial Public Class MainForm
     Dim ds As New DataSet
 
     ds = pannello_utente.get_pannelloutente_ordini
-    ' Orders are bound to the invoice grid, replacing whatever list it was showing.
+    ' Orders are bound to the invoice grid, which the orders page shows, replacing whatever list
+    ' it was showing.
     gv_pannelloutente_listafatture.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
     gv_pannelloutente_listafatture.AutoGenerateColumns = False
     gv_pannelloutente_listafatture.DataSource = ds.Tables("ordini")
@@ -560,6 +575,7 @@ Partial Public Class MainForm
     ' Roots are the categories with padre=0. The filter stays on the table's DefaultView after
     ' this method.
     dt.DefaultView.RowFilter = "padre=0"
+    treeview_carrello_categorie.Nodes.Clear()
     ' ToTable copies the filtered rows, so filter changes made while building children do not
     ' disturb this loop.
     For Each rw In dt.DefaultView.ToTable.Rows
@@ -568,7 +584,6 @@ Partial Public Class MainForm
       ' The node Name carries the category id, so a node can be looked up by key.
       nodo_categ.Name = CStr(rw.Item("id"))
       Call sub_treeview(CStr(rw.Item("id")), nodo_categ, dt)
-      ' Existing nodes are not cleared, so each call appends another full set of root categories.
       treeview_carrello_categorie.Nodes.Add(nodo_categ)
 
     Next

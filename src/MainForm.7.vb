@@ -36,7 +36,7 @@ Partial Public Class MainForm
                 tmp_node.Name = dr("id")
 
                 node.Nodes.Add(tmp_node)
-                Call sub_treeview(dr("id"), node, dt)
+                Call sub_treeview(dr("id"), tmp_node, dt)
             End If
 
         Next
@@ -100,6 +100,7 @@ Partial Public Class MainForm
     Public Shared Sub carica_carrello_cart()
         My.Forms.MainForm.gv_carrello_cart_listaprodotti.AutoGenerateColumns = False
         My.Forms.MainForm.gv_carrello_cart_listaprodotti.DataSource = dt_carrello
+        My.Forms.MainForm.lb_carrello_totale_valore.Text = Format(somma_carrello(), "C2")
 
     End Sub
     Private Sub pn_carrello_cart_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pn_carrello_cart.Paint
@@ -135,6 +136,7 @@ Partial Public Class MainForm
 
     Private Sub dp_selezionascheda_impianto_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dp_selezionascheda_impianto.SelectionChangeCommitted
         ' The list reloaded depends on the current service type; other types leave it unchanged.
+        variabili.id_Selezionaauto_impianto = dp_selezionascheda_impianto.SelectedValue
         Select Case variabili.tipo_servizio
             Case generale.tipo_servizio.ANOMALIE
                 Call datab_elenco_anomalie()
@@ -244,7 +246,8 @@ Partial Public Class MainForm
                 tmp_scannerrrori = tmp_scannerrrori & "</tr>"
 
                 ' With no fault rows, the table holds only the header row. Cell values are
-                ' appended as they are.
+                ' appended as they are. Column names as the designer spells them: Mono's lookup by
+                ' name is case-sensitive.
                 For i = 0 To (gv_pannelloticket_errori.RowCount - 1)
                     tmp_scannerrrori = tmp_scannerrrori & "<tr>"
 
@@ -253,11 +256,11 @@ Partial Public Class MainForm
                     tmp_scannerrrori = tmp_scannerrrori & "</td>"
 
                     tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("centralina", i).Value
+                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("Centralina", i).Value
                     tmp_scannerrrori = tmp_scannerrrori & "</td>"
 
                     tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("descrizione", i).Value
+                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("Descrizione", i).Value
                     tmp_scannerrrori = tmp_scannerrrori & "</td>"
 
                     tmp_scannerrrori = tmp_scannerrrori & "</tr>"
@@ -288,7 +291,7 @@ Partial Public Class MainForm
                             tx_pannelloticket_descrizioneprobelma.Text.ToString & tmp_scannerrrori, _
                             My.Settings.id_utente.ToString, _
                             tx_pannelloticket_targa.Text.Trim, _
-                            tx_pannellotarga_kmtotali.Text.Trim, _
+                            TextBox3.Text.Trim, _
                             "", _
                             "")
 

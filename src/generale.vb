@@ -1414,7 +1414,11 @@ Public Class generale
 
     End Sub
     Public Shared Sub Scrivi_log(filename As String, testo As String, categoria As String)
-
+        ' Appends one line to the log crea_log started; before any log is started there is none.
+        If filename = "" Then Exit Sub
+        Dim objWriter As New System.IO.StreamWriter(Application.StartupPath & "\" & filename, True)
+        objWriter.WriteLine(DateTime.Now.ToString + vbTab + categoria + vbTab + testo)
+        objWriter.Close()
     End Sub
     ''' <summary>
     ''' Maps function to base function, then finds the funzioni_base row by primary key. Any
@@ -2023,7 +2027,13 @@ Public Class generale
         bt_sender = CType(sender, Button)
         Dim id_funzione As String
         id_funzione = get_funzionefromfunzioenbase(bt_sender.Name.Replace("bt_acquista_", ""), ds_configurazione.Tables("rel_funzione_funzionebase"))
-        System.Diagnostics.Process.Start("http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione)
+        Try
+            System.Diagnostics.Process.Start("http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux finds xdg-open for a web address but then gives up ("Cannot find the
+            ' specified file"), so the desktop's opener is called directly.
+            System.Diagnostics.Process.Start("xdg-open", "http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione)
+        End Try
     End Sub
     ''' <summary>
     ''' Returns Nothing; the button is reached through panel.Controls. Its Name is the base function
@@ -2818,6 +2828,7 @@ Public Class generale
         If dt_carrello.Columns.Count = 0 Then
             Dim prodotto_primaryKey(1) As DataColumn
             dt_carrello.Columns.Add("id").AutoIncrement = True
+            dt_carrello.Columns("id").AutoIncrementSeed = 1
             dt_carrello.Columns.Add("id_prodotto").DefaultValue = "0"
             dt_carrello.Columns.Add("nomeprodotto").DefaultValue = ""
             dt_carrello.Columns.Add("codice_prodotto").DefaultValue = ""

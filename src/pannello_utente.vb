@@ -49,4 +49,12 @@ Public Class pannello_utente
         sc.Close()
         Return ds
     End Function
+
+    Public Shared Function get_pannelloutente_cambiopw(new_password As String) As Boolean
+        Dim sc As New ServiceReference1.ServiceClient
+        Dim esito As Boolean = False
+        esito = sc.Getpannelloutente_cambiopw(My.Settings.user_id.ToString(), My.Settings.password.ToString(), new_password)
+        sc.Close()
+        Return esito
+    End Function
 End Class

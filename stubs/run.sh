@@ -66,5 +66,6 @@ fi
 # for ever: ptyfix.so makes them busy, so the program's port search skips them.
 export ZENROVEX_HIDE_PORTS="${ZENROVEX_HIDE_PORTS-$(ls /dev/ttyS* 2>/dev/null | tr '\n' ':')}"
 export LD_PRELOAD="$STATE/ptyfix.so${LD_PRELOAD:+:$LD_PRELOAD}"
+export PATH="$STUBS/bin:$PATH"   # stand-in browser opener (stubs/bin/xdg-open)
 
 "$@"

@@ -6,12 +6,14 @@
 ' ignored. Usage: mono adattatore.exe STATE_FOLDER DATA_FILE
 '   STATE_FOLDER/adapter-serial.txt  the serial number (AT@2 reads it, AT@3 writes it)
 '   STATE_FOLDER/adapter.log         every command line received, one a line
-'   DATA_FILE (risposte.txt)         request<TAB>reply rows for non-AT requests, read per request
+'   DATA_FILE (risposte.txt)         request<TAB>reply rows for non-AT requests, read per request;
+'                                    a reply "A|B" gives A, then B, then A again (per request)
 Module Adattatore
     Const Identita As String = "ELM327 v1.5"
     Const SerialeIniziale As String = "ZX0000000001"
     Dim cartella As String
     Dim fileDati As String
+    Dim turni As New Dictionary(Of String, Integer)
 
     Sub Main(args As String())
         cartella = If(args.Length > 0, args(0), ".")
@@ -61,7 +63,10 @@ Module Adattatore
                 If r.StartsWith("#") OrElse Not r.Contains(vbTab) Then Continue For
                 Dim campi = r.Split(New Char() {ChrW(9)}, 2)
                 If campi(0).Replace(" ", "").ToUpperInvariant() = c Then
-                    Return campi(1).Trim.Replace("\r", vbCr) & vbCr
+                    Dim alternative = campi(1).Trim.Split("|"c)
+                    Dim turno = If(turni.ContainsKey(c), turni(c), 0)
+                    turni(c) = turno + 1
+                    Return alternative(turno Mod alternative.Length).Trim.Replace("\r", vbCr) & vbCr
                 End If
             Next
         End If
