@@ -11,59 +11,6 @@ Public Class DiagnosiTests
 
     Private Shared ReadOnly LogAdattatore As String = Path.Combine(If(Environment.GetEnvironmentVariable("ZENROVEX_STUB_STATE"), "."), "adapter.log")
 
-    ' Runs corpo on its own UI thread with the adapter's port in the settings and the diagnosis of
-    ' plant 901 open on its home page (INFO ECU), then leaves the port settings as they were.
-    Private Shared Sub InDiagnosi(corpo As Action(Of MainForm))
-        Dim porta = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
-        Assert.False(String.IsNullOrEmpty(porta), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
-        Dim vecchiaPorta = MySettings.Default.seriale_porta
-        Dim vecchiaVelocita = MySettings.Default.seriale_velocita
-        Try
-            MySettings.Default.user_id = "officina1"
-            MySettings.Default.password = "segreta123"
-            MySettings.Default.id_utente = "501"
-            MySettings.Default.seriale_porta = porta
-            MySettings.Default.seriale_velocita = 38400
-            Interfaccia.Esegui(Sub()
-                                   variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI
-                                   variabili.id_strumento = "1"
-                                   variabili.dt_strumenti = generale.get_listastrumenti()
-                                   variabili.id_selezionaauto_marca = 1
-                                   variabili.id_selezionaauto_modello = 11
-                                   variabili.id_selezionaauto_motorizzazione = 111
-                                   variabili.id_selezionaauto_codicemotore = 1111
-                                   variabili.id_Selezionaauto_sistema = 3
-                                   variabili.id_Selezionaauto_impianto = 901
-                                   variabili.nome_selezionaauto_marca = "Fiat"
-                                   variabili.nome_selezionaauto_modello = "Punto"
-                                   variabili.nome_selezionaauto_motorizzazione = "1.3 Multijet"
-                                   variabili.nome_selezionaauto_codicemotore = "199A3000"
-                                   variabili.nome_Selezionaauto_sistema = "Iniezione"
-                                   variabili.nome_Selezionaauto_impianto = "Bosch EDC16C39"
-                                   variabili.debug_id_funzione = "0"
-                                   variabili.disattiva_checkacquisto = False
-                                   variabili.id_identificativo_impianto = 0
-                                   variabili.Current_log = ""
-                                   Dim main = MyProject.Forms.MainForm
-                                   main.Show()
-                                   main.dp_connettori.Items.Add("Presa OBD")
-                                   main.dp_connettori.SelectedIndex = 0
-                                   MainForm.set_panel_navigazione(generale.tipo_panel.SELEZIONA_HOMESTURMENTO)
-                                   Try
-                                       corpo(main)
-                                   Finally
-                                       generale.disabilia_timers_Strumento()
-                                       ' The log is written in the startup folder (the test host's).
-                                       If variabili.Current_log <> "" Then File.Delete(Path.Combine(Application.StartupPath, variabili.Current_log))
-                                   End Try
-                               End Sub)
-        Finally
-            MySettings.Default.seriale_porta = vecchiaPorta
-            MySettings.Default.seriale_velocita = vecchiaVelocita
-            MySettings.Default.Save()
-        End Try
-    End Sub
-
     ' A page button built by costruisci_schermata_pagine, clicked as the user does.
     Private Shared Sub Pagina(main As MainForm, testo As String)
         Dim bt = main.pn_pagine_pulsanti.Controls.OfType(Of Button).Single(Function(b) b.Text = testo)
@@ -84,7 +31,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Home_diagnosi_carica_le_pagine_il_titolo_e_avvia_il_log()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        ' One button per page; the diagnosis pages come first.
                        Dim pagine = main.pn_pagine_pulsanti.Controls.OfType(Of Button).Select(Function(b) b.Text).ToList
                        Assert.Equal({"INFO ECU", "PARAMETRI", "ERRORI"}, pagine.Take(3))
@@ -103,7 +50,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Info_ecu_decodifica_gli_identificativi_e_apre_la_descrizione_dell_impianto()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Dim valori = ValoriDi(main.gv_listainfoecu.DataSource)
                        Assert.Equal("ZFA19900005123456", valori(101).Trim)
                        Assert.Equal("55195887", valori(102).Trim)
@@ -118,7 +65,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Parametri_decodificati_e_letti_dal_vivo_finche_sono_spuntati()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Pagina(main, "PARAMETRI")
                        Dim valori = ValoriDi(main.gv_listaparametri.DataSource)
                        Assert.Contains(valori(111), {"863 rpm", "900 rpm"})
@@ -152,7 +99,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Errori_letti_dalla_centralina_con_pulsanti_e_descrizione_estesa()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        ' The errors function is not bought: the list stays hidden.
                        Pagina(main, "ERRORI")
                        Assert.False(main.gv_listaerrori.Visible)
@@ -190,7 +137,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Comandi_di_background_quando_nulla_si_ripete()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Assert.True(main.timer_background.Enabled)
                        Assert.Equal(100, main.timer_background.Interval)
                        Assert.False(main.timer_letturaparametri.Enabled)
@@ -203,7 +150,7 @@ Public Class DiagnosiTests
 
     <Fact>
     Public Sub Uscire_dalla_diagnosi_chiede_conferma_e_spegne_la_comunicazione()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        For Each risposta In {DialogResult.No, DialogResult.Cancel}
                            Interfaccia.Messaggi.Clear()
                            Interfaccia.Risposta = risposta

@@ -67,6 +67,68 @@ Public Class Interfaccia
         Loop
     End Sub
 
+    ' The lines the adapter stand-in has received so far.
+    Public Shared Function Ricevuti() As List(Of String)
+        Dim log = IO.Path.Combine(Environment.GetEnvironmentVariable("ZENROVEX_STUB_STATE"), "adapter.log")
+        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log).ToList, New List(Of String))
+    End Function
+
+    ' Runs corpo on its own UI thread with the adapter's port in the settings and the diagnosis of
+    ' instrument 1 on plant 901 open on its home page (INFO ECU), as a licensed vehicle selection
+    ' leaves it; then stops the page timers and leaves the settings as they were.
+    Public Shared Sub InDiagnosi(corpo As Action(Of MainForm))
+        Dim porta = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
+        Assert.False(String.IsNullOrEmpty(porta), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
+        Dim s = zenrovex.My.MySettings.Default
+        Dim vecchiaPorta = s.seriale_porta, vecchiaVelocita = s.seriale_velocita
+        s.user_id = "officina1"
+        s.password = "segreta123"
+        s.id_utente = "501"
+        s.seriale_porta = porta
+        s.seriale_velocita = 38400
+        variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI
+        variabili.id_strumento = "1"
+        variabili.id_selezionaauto_marca = 1
+        variabili.id_selezionaauto_modello = 11
+        variabili.id_selezionaauto_motorizzazione = 111
+        variabili.id_selezionaauto_codicemotore = 1111
+        variabili.id_Selezionaauto_sistema = 3
+        variabili.id_Selezionaauto_impianto = 901
+        variabili.nome_selezionaauto_marca = "Fiat"
+        variabili.nome_selezionaauto_modello = "Punto"
+        variabili.nome_selezionaauto_motorizzazione = "1.3 Multijet"
+        variabili.nome_selezionaauto_codicemotore = "199A3000"
+        variabili.nome_Selezionaauto_sistema = "Iniezione"
+        variabili.nome_Selezionaauto_impianto = "Bosch EDC16C39"
+        variabili.funzioniattive.Clear()
+        variabili.debug_id_funzione = "0"
+        variabili.disattiva_checkacquisto = False
+        variabili.id_identificativo_impianto = 0
+        variabili.Current_log = ""
+        Try
+            Esegui(Sub()
+                       variabili.dt_strumenti = generale.get_listastrumenti()
+                       Dim main = zenrovex.My.MyProject.Forms.MainForm
+                       main.Show()
+                       main.dp_connettori.Items.Add("Presa OBD")
+                       main.dp_connettori.SelectedIndex = 0
+                       MainForm.set_panel_navigazione(generale.tipo_panel.SELEZIONA_HOMESTURMENTO)
+                       Try
+                           corpo(main)
+                       Finally
+                           generale.disabilia_timers_Strumento()
+                           ' The log is written in the startup folder (the test host's).
+                           If variabili.Current_log <> "" Then IO.File.Delete(IO.Path.Combine(Application.StartupPath, variabili.Current_log))
+                       End Try
+                   End Sub)
+        Finally
+            variabili.funzioniattive.Clear()
+            s.seriale_porta = vecchiaPorta
+            s.seriale_velocita = vecchiaVelocita
+            s.Save()
+        End Try
+    End Sub
+
     ' Calls one of the program's own event handlers, private ones included.
     Public Shared Sub Gestore(oggetto As Object, nome As String, Optional e As EventArgs = Nothing)
         oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, New Object() {oggetto, If(e, EventArgs.Empty)})

@@ -16,58 +16,6 @@ Public Class PagineTests
         Return IO.Path.Combine(Environment.GetEnvironmentVariable("ZENROVEX_STUB_STATE"), nome)
     End Function
 
-    ' The lines the adapter stand-in has received so far.
-    Private Shared Function Ricevuti() As List(Of String)
-        Return If(IO.File.Exists(Stato("adapter.log")), IO.File.ReadAllLines(Stato("adapter.log")).ToList, New List(Of String))
-    End Function
-
-    ' Runs the body on a UI thread of its own with the diagnosis home panel of instrument 1 open on
-    ' the adapter's port; stops the page timers and puts the settings back afterwards.
-    Private Shared Sub InDiagnosi(corpo As Action(Of MainForm))
-        Dim s = MySettings.Default
-        Dim porta = s.seriale_porta, velocita = s.seriale_velocita
-        s.user_id = "officina1"
-        s.password = "segreta123"
-        s.id_utente = "501"
-        s.seriale_porta = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
-        s.seriale_velocita = 38400
-        variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI
-        variabili.id_strumento = "1"
-        variabili.id_selezionaauto_marca = 1
-        variabili.id_selezionaauto_modello = 11
-        variabili.id_selezionaauto_motorizzazione = 111
-        variabili.id_selezionaauto_codicemotore = 1111
-        variabili.id_Selezionaauto_sistema = 3
-        variabili.id_Selezionaauto_impianto = 901
-        variabili.nome_selezionaauto_marca = "Fiat"
-        variabili.nome_selezionaauto_modello = "Punto"
-        variabili.nome_selezionaauto_motorizzazione = "1.3 Multijet"
-        variabili.nome_selezionaauto_codicemotore = "199A3000"
-        variabili.nome_Selezionaauto_sistema = "Motore"
-        variabili.nome_Selezionaauto_impianto = "Bosch EDC16C39"
-        variabili.funzioniattive.Clear()
-        variabili.debug_id_funzione = "0"
-        variabili.disattiva_checkacquisto = False
-        variabili.Current_log = ""
-        Try
-            Interfaccia.Esegui(Sub()
-                                   variabili.dt_strumenti = generale.get_listastrumenti()
-                                   Dim main = MyProject.Forms.MainForm
-                                   main.Show()
-                                   MainForm.set_panel_navigazione(generale.tipo_panel.SELEZIONA_HOMESTURMENTO)
-                                   Try
-                                       corpo(main)
-                                   Finally
-                                       generale.disabilia_timers_Strumento()
-                                   End Try
-                               End Sub)
-        Finally
-            variabili.funzioniattive.Clear()
-            s.seriale_porta = porta
-            s.seriale_velocita = velocita
-            s.Save()
-        End Try
-    End Sub
 
     ' Clicks the page button of the home panel, as the user does.
     Private Shared Sub Pagina(main As MainForm, nome As String)
@@ -86,25 +34,25 @@ Public Class PagineTests
     ' never end here: under Mono a timer whose tick outlasts its interval is always due), and the
     ' lines the adapter received for it.
     Private Shared Function Giro(main As MainForm) As List(Of String)
-        Dim prima = Ricevuti().Count
+        Dim prima = Interfaccia.Ricevuti().Count
         Interfaccia.Gestore(main, "timer_letturaparametri_Tick")
         Dim fine = DateTime.Now.AddSeconds(3)
-        Do While Ricevuti().Count < prima + variabili.dt_ripetitivi.Rows.Count AndAlso DateTime.Now < fine
+        Do While Interfaccia.Ricevuti().Count < prima + variabili.dt_ripetitivi.Rows.Count AndAlso DateTime.Now < fine
             Threading.Thread.Sleep(50)
         Loop
-        Return Ricevuti().Skip(prima).ToList
+        Return Interfaccia.Ricevuti().Skip(prima).ToList
     End Function
 
     <Fact>
     Public Sub Simulazione_accende_invia_il_comando_simulato_e_regola_i_byte()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Dim gv = main.gv_paginasimulazioni_pulsanti
-                       Dim prima = Ricevuti().Count
+                       Dim prima = Interfaccia.Ricevuti().Count
                        Pagina(main, "bt_SIMULAZIONE_4")
                        Assert.True(main.pn_pagine_simula.Visible)
                        Assert.Equal({"Simulazione temperatura motore", "Simulazione giri motore"}, Nomi(gv))
-                       Assert.Contains("30110000", Ricevuti().Skip(prima))
-                       Assert.Contains("3012000000", Ricevuti().Skip(prima))
+                       Assert.Contains("30110000", Interfaccia.Ricevuti().Skip(prima))
+                       Assert.Contains("3012000000", Interfaccia.Ricevuti().Skip(prima))
 
                        ' On: orange, its commands are sent, then each tick sends the simulated one
                        ' and the value column shows the regulated value.
@@ -133,7 +81,7 @@ Public Class PagineTests
 
     <Fact>
     Public Sub Configurazioni_e_attuatori_si_regolano_come_la_simulazione()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Pagina(main, "bt_CONFIGURAZIONI_5")
                        Assert.Equal("5", variabili.id_pagina)
                        Dim gv = main.gv_paginaconfigurazioni_pulsanti
@@ -163,7 +111,7 @@ Public Class PagineTests
     <Fact>
     Public Sub Vales_pulsanti_caselle_freccia_coppia_e_acquista()
         IO.File.Delete(Stato("browser.log"))
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Compra(231)
                        Compra(232)
                        Pagina(main, "bt_VALES_7")
@@ -192,9 +140,9 @@ Public Class PagineTests
                        Assert.True(main.lb_valorecoppia.Visible)
 
                        ' An output-0 button sends its commands (its confirmation is answered).
-                       Dim prima = Ricevuti().Count
+                       Dim prima = Interfaccia.Ricevuti().Count
                        CType(pn.Controls("234"), Button).PerformClick()
-                       Assert.Contains("31 01 30 10", Ricevuti().Skip(prima))
+                       Assert.Contains("31 01 30 10", Interfaccia.Ricevuti().Skip(prima))
 
                        ' "Acquista" opens the purchase page of the function in the browser.
                        CType(pn.Controls("bt_acquista_233"), Button).PerformClick()
@@ -208,7 +156,7 @@ Public Class PagineTests
 
     <Fact>
     Public Sub Messaggi_dei_comandi_conferma_a_tempo_e_in_background()
-        InDiagnosi(Sub(main)
+        Interfaccia.InDiagnosi(Sub(main)
                        Pagina(main, "bt_VALES_7")
                        Dim pn = main.pn_pulsanti_vales
                        ' Nobody answers the boxes but the user's CHIUDI below.
@@ -231,16 +179,16 @@ Public Class PagineTests
                            ' Timed: progress bar, no CHIUDI; it closes by itself, then the next
                            ' command goes.
                            visti.Clear()
-                           Dim prima = Ricevuti().Count
+                           Dim prima = Interfaccia.Ricevuti().Count
                            CType(pn.Controls("235"), Button).PerformClick()
                            Assert.Equal({"Spurgo impianto in corso: attendere|True|False|True"}, visti)
-                           Assert.Equal({"31 01 30 20", "33 01 30 20"}, Ricevuti().Skip(prima).Where(Function(r) r.StartsWith("31 01 30") OrElse r.StartsWith("33 01 30")))
+                           Assert.Equal({"31 01 30 20", "33 01 30 20"}, Interfaccia.Ricevuti().Skip(prima).Where(Function(r) r.StartsWith("31 01 30") OrElse r.StartsWith("33 01 30")))
 
                            ' Background: the box stays while the commands go on, then closes itself.
                            visti.Clear()
-                           prima = Ricevuti().Count
+                           prima = Interfaccia.Ricevuti().Count
                            CType(pn.Controls("236"), Button).PerformClick()
-                           Assert.Equal({"31 01 30 30", "33 01 30 30"}, Ricevuti().Skip(prima).Where(Function(r) r.StartsWith("31 01 30") OrElse r.StartsWith("33 01 30")))
+                           Assert.Equal({"31 01 30 30", "33 01 30 30"}, Interfaccia.Ricevuti().Skip(prima).Where(Function(r) r.StartsWith("31 01 30") OrElse r.StartsWith("33 01 30")))
                            Dim box = Application.OpenForms.OfType(Of box_messaggio).Single
                            Assert.True(box.Visible)
                            Assert.False(box.Modal)

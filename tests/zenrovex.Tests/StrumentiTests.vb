@@ -11,12 +11,6 @@ Public Class StrumentiTests
         Return p
     End Function
 
-    ' The lines the adapter stand-in has received so far.
-    Private Shared Function Ricevuti() As List(Of String)
-        Dim log = IO.Path.Combine(Environment.GetEnvironmentVariable("ZENROVEX_STUB_STATE"), "adapter.log")
-        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log).ToList, New List(Of String))
-    End Function
-
     ' Runs the body as officina1 on a UI thread of its own, then puts the serial settings back.
     Private Shared Sub ComeUtente(corpo As Action)
         Dim s = MySettings.Default
@@ -66,12 +60,12 @@ Public Class StrumentiTests
                        s.seriale_velocita = 9600
 
                        ' A calculation instrument does nothing.
-                       Dim prima = Ricevuti().Count
+                       Dim prima = Interfaccia.Ricevuti().Count
                        Pulsante(main, "3").PerformClick()
                        Interfaccia.Attendi()
                        Assert.Equal("", variabili.id_strumento)
                        Assert.Equal("COM9", s.seriale_porta)
-                       Assert.Equal(prima, Ricevuti().Count)
+                       Assert.Equal(prima, Interfaccia.Ricevuti().Count)
 
                        ' Forced port: its port and speed, the port opens, the serial number is read,
                        ' the licence is refused and the instrument panel stays.
@@ -82,7 +76,7 @@ Public Class StrumentiTests
                        Assert.Equal(Porta(), s.seriale_porta)
                        Assert.Equal(38400, s.seriale_velocita)
                        Assert.False(s.attiva_debug)
-                       Assert.Contains("AT@2", Ricevuti().Skip(prima))
+                       Assert.Contains("AT@2", Interfaccia.Ricevuti().Skip(prima))
                        Assert.Empty(Interfaccia.Messaggi)
                        Assert.Equal(generale.tipo_panel.SELEZIONA_STRUMENTO, variabili.panel_current)
                        Assert.True(main.pn_selezione_strumento.Visible)
@@ -90,13 +84,13 @@ Public Class StrumentiTests
 
                        ' Port scan: the search finds the adapter; the debug setting is saved.
                        s.seriale_porta = "COM9"
-                       prima = Ricevuti().Count
+                       prima = Interfaccia.Ricevuti().Count
                        Pulsante(main, "2").PerformClick()
                        Interfaccia.Attendi()
                        Assert.Equal("2", variabili.id_strumento)
                        Assert.Equal(Porta(), s.seriale_porta)
                        Assert.True(s.attiva_debug)
-                       Assert.Equal({"ATH1", "ATZ", "AT@2"}, Ricevuti().Skip(prima))
+                       Assert.Equal({"ATH1", "ATZ", "AT@2"}, Interfaccia.Ricevuti().Skip(prima))
                        Assert.Empty(Interfaccia.Messaggi)
                        Assert.True(main.pn_selezione_strumento.Visible)
                    End Sub)
@@ -110,11 +104,11 @@ Public Class StrumentiTests
         Try
             ComeUtente(Sub()
                            Dim main = PannelloStrumenti()
-                           Dim prima = Ricevuti().Count
+                           Dim prima = Interfaccia.Ricevuti().Count
                            Pulsante(main, "1").PerformClick()
                            Interfaccia.Attendi()
                            Assert.Equal({"Strumento non collegato"}, Interfaccia.Messaggi)
-                           Assert.Equal(prima, Ricevuti().Count)
+                           Assert.Equal(prima, Interfaccia.Ricevuti().Count)
                            Assert.True(main.pn_selezione_strumento.Visible)
                        End Sub)
         Finally
@@ -184,13 +178,13 @@ Public Class StrumentiTests
                        Assert.False(main.pn_connessioni_strumento.Visible)
 
                        ' Power on/off: its two commands reach the adapter.
-                       Dim prima = Ricevuti().Count
+                       Dim prima = Interfaccia.Ricevuti().Count
                        Interfaccia.Gestore(main, "bt_selezionaauto_poweronoff_Click")
                        Dim fine = DateTime.Now.AddSeconds(5)
-                       Do While Ricevuti().Count < prima + 2 AndAlso DateTime.Now < fine
+                       Do While Interfaccia.Ricevuti().Count < prima + 2 AndAlso DateTime.Now < fine
                            Interfaccia.Attendi(100)
                        Loop
-                       Assert.Equal({"at IO 9 00001388", "at IO 9 ffffffff"}, Ricevuti().Skip(prima))
+                       Assert.Equal({"at IO 9 00001388", "at IO 9 ffffffff"}, Interfaccia.Ricevuti().Skip(prima))
                        main.SerialPort1.Close()
                    End Sub)
     End Sub
