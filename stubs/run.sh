@@ -68,4 +68,4 @@ export ZENROVEX_HIDE_PORTS="${ZENROVEX_HIDE_PORTS-$(ls /dev/ttyS* 2>/dev/null | 
 export LD_PRELOAD="$STATE/ptyfix.so${LD_PRELOAD:+:$LD_PRELOAD}"
 export PATH="$STUBS/bin:$PATH"   # stand-in browser opener (stubs/bin/xdg-open)
 
-"$@"
+"$@" 9>&-   # the command and what it leaves running do not hold the lock
