@@ -2027,12 +2027,13 @@ Public Class generale
         bt_sender = CType(sender, Button)
         Dim id_funzione As String
         id_funzione = get_funzionefromfunzioenbase(bt_sender.Name.Replace("bt_acquista_", ""), ds_configurazione.Tables("rel_funzione_funzionebase"))
+        Dim indirizzo As String = "http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione
         Try
-            System.Diagnostics.Process.Start("http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione)
+            System.Diagnostics.Process.Start(indirizzo)
         Catch ex As System.ComponentModel.Win32Exception
             ' Mono on Linux finds xdg-open for a web address but then gives up ("Cannot find the
             ' specified file"), so the desktop's opener is called directly.
-            System.Diagnostics.Process.Start("xdg-open", "http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione)
+            System.Diagnostics.Process.Start("xdg-open", indirizzo)
         End Try
     End Sub
     ''' <summary>
