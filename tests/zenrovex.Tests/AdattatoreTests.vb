@@ -29,6 +29,12 @@ Public Class AdattatoreTests
     <Fact>
     Public Sub Cercaseriale_trova_la_porta_dell_adattatore()
         Dim p = Porta()
+        ' Drops the replies an earlier request sent without reading (power on/off) left on the line.
+        Using port As New SerialPort(p, 38400)
+            port.Open()
+            Threading.Thread.Sleep(300)
+            port.DiscardInBuffer()
+        End Using
         ConPorta("COM9", Sub()
                              generale.cercaseriale()
                              Assert.Equal(p, MySettings.Default.seriale_porta)
