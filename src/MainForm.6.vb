@@ -364,8 +364,9 @@ Partial Public Class MainForm
   End Sub
 
   Private Sub main_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    ' Closing the main form ends the whole application, including any other open forms.
-    Application.Exit()
+    ' Closing the main form ends the whole application, including any other open forms; the
+    ' closing that Application.Exit raises itself does not call it again.
+    If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
   End Sub
 
   Private Sub gv_paginaconfigurazioni_pulsanti_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_paginaconfigurazioni_pulsanti.CellClick

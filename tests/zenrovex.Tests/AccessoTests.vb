@@ -26,11 +26,29 @@ Public Class AccessoTests
                                Assert.Equal("ID: officina1", main.lb_master_id_utente.Text)
                                Assert.Equal("501", MySettings.Default.id_utente)
                            End Sub)
+        ' As at the next start: the settings come back from what was saved.
+        MySettings.Default.Reload()
         Interfaccia.Esegui(Sub()
                                Dim f = MyProject.Forms.login
                                f.Show()
                                Assert.Equal("officina1", f.tx_login_iduser.Text)
                                Assert.Equal("segreta123", f.tx_login_password.Text)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Chiudere_la_finestra_principale_chiude_il_programma_una_volta()
+        Interfaccia.Esegui(Sub()
+                               Dim l = MyProject.Forms.login
+                               l.Show()
+                               l.Hide()
+                               Dim main = MyProject.Forms.MainForm
+                               main.Show()
+                               Dim chiusure As New List(Of CloseReason)
+                               AddHandler main.FormClosing, Sub(o, e) chiusure.Add(e.CloseReason)
+                               main.Close()
+                               Assert.Equal({CloseReason.ApplicationExitCall, CloseReason.UserClosing}, chiusure.ToArray)
+                               Assert.Empty(Application.OpenForms)
                            End Sub)
     End Sub
 
