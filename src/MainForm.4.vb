@@ -206,7 +206,7 @@ Partial Public Class MainForm
         dt_funzione_incorso.Columns.Add("valore")
         ' DefaultValue is set after the column exists. Rows already in the table keep DBNull, and
         ' False applies only to rows added later.
-        dt_funzione_incorso.Columns.Add("attiva_tds").DefaultValue = False
+        dt_funzione_incorso.Columns.Add("attiva_tds", GetType(Boolean)).DefaultValue = False
         ' Bound before the loop, so each value shows as soon as it is written.
         gv_listaparametri.DataSource = dt_funzione_incorso
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "Parametri=1"

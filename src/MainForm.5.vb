@@ -474,6 +474,8 @@ Partial Public Class MainForm
 
 
                 Next
+                ' Under Mono the grid is not redrawn when a value of its bound table changes.
+                gv_listaparametri.Invalidate()
 
             Case generale.tipo_pagina.PAGINA_SIMULA, generale.tipo_pagina.PAGINA_CONFIGURAZIONI, generale.tipo_pagina.PAGINA_ATTUATORI
 
@@ -565,6 +567,17 @@ Partial Public Class MainForm
 
         End Select
 
+        ' Under Mono the next tick comes before any paint while a tick outlasts the interval: what
+        ' this one changed is drawn now.
+        Call ridisegna(Me)
+
+    End Sub
+
+    Private Sub ridisegna(ByVal controllo As Control)
+        controllo.Update()
+        For Each figlio As Control In controllo.Controls
+            ridisegna(figlio)
+        Next
     End Sub
 
     ''' <summary>
