@@ -25,11 +25,11 @@ Public Class regole
     Public Shared Function HexToAscii(ByVal valore As String) As String
         Dim pulito As String = valore.Replace(" ", "")
         Dim risposta As String = ""
-        Dim codice As Long
-        If pulito.Length Mod 2 <> 0 OrElse Not LeggiHex(pulito, codice) Then Return valore
+        Dim codice As Integer
+        If pulito.Length Mod 2 <> 0 OrElse Not pulito.All(AddressOf Uri.IsHexDigit) Then Return valore
         For i As Integer = 0 To pulito.Length - 2 Step 2
             codice = Convert.ToInt32(pulito.Substring(i, 2), 16)
-            If codice >= &H20 And codice <= &H7E Then risposta = risposta & ChrW(CInt(codice))
+            If codice >= &H20 And codice <= &H7E Then risposta = risposta & ChrW(codice)
         Next
         Return risposta
     End Function

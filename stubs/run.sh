@@ -10,8 +10,11 @@ mkdir -p "$STATE"
 # One run at a time on this machine: the stand-ins listen on fixed ports.
 exec 9>/tmp/zenrovex-stubs.lock
 flock 9
+# Each stand-in runs in a process group of its own (set -m), stopped whole: a restart loop can
+# start no new process between the stop of its child and its own.
+set -m
 PIDS=()
-stop_all() { for p in "${PIDS[@]}"; do pkill -P "$p" 2>/dev/null; kill "$p" 2>/dev/null; done; wait 2>/dev/null; }
+stop_all() { for p in "${PIDS[@]}"; do kill -- "-$p" 2>/dev/null; done; wait 2>/dev/null; }
 trap stop_all EXIT
 
 export MONO_IOMAP=all

@@ -9,7 +9,6 @@
 '   DATA_FILE (risposte.txt)         request<TAB>reply rows for non-AT requests, read per request;
 '                                    a reply "A|B" gives A, then B, then A again (per request)
 Module Adattatore
-    Const Identita As String = "ELM327 v1.5"
     Const SerialeIniziale As String = "ZX0000000001"
     Dim cartella As String
     Dim fileDati As String
@@ -47,8 +46,6 @@ Module Adattatore
         File.AppendAllText(Path.Combine(cartella, "adapter.log"), comando & vbLf)
         Dim c = comando.Replace(" ", "").ToUpperInvariant()
         Dim fileSeriale = Path.Combine(cartella, "adapter-serial.txt")
-        If c = "ATZ" OrElse c = "ATI" Then Return Identita & vbCr
-        If c = "AT@1" Then Return "OBDII to RS232 Interpreter" & vbCr
         If c = "AT@2" Then
             If File.Exists(fileSeriale) Then Return File.ReadAllText(fileSeriale).Trim & vbCr
             Return SerialeIniziale & vbCr

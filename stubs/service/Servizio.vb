@@ -308,7 +308,12 @@ Public Class Servizio
     '--------------------------------------------------------------------- strumenti
     Public Function GetStrumenti(utente As String, password As String) As DataSet Implements IService.GetStrumenti
         Controlla(utente, password)
-        Return Risposta("strumenti", Tra("id_strumento", "strumenti_utente", "id_strumento", "user_id=" & Q(utente)), "id_strumento", "id_strumento", "nome", "attiva_calcolo", "forza_porta", "seriale_nomeporta", "seriale_velocita", "attivo_tds_debug", "disattiva_checkacquisto")
+        Dim ds = Risposta("strumenti", Tra("id_strumento", "strumenti_utente", "id_strumento", "user_id=" & Q(utente)), "id_strumento", "id_strumento", "nome", "attiva_calcolo", "forza_porta", "seriale_nomeporta", "seriale_velocita", "attivo_tds_debug", "disattiva_checkacquisto")
+        ' The purchase checks stay on, whatever the data holds (as no function comes back bought).
+        For Each r As DataRow In ds.Tables(0).Rows
+            r("disattiva_checkacquisto") = False
+        Next
+        Return ds
     End Function
 
     ' The licence server is not rebuilt: every instrument is refused.

@@ -54,8 +54,8 @@ Public Class AdattatoreTests
     Public Sub SendObdRequest_riceve_la_risposta_a_riga_e_a_caratteri()
         Using port As New SerialPort(Porta(), 38400)
             port.ReadTimeout = 2000
-            Assert.Contains("41 0C 1A F8", generale.sendObdRequest("010C", port, True, 100, 0))
-            Assert.Contains("41 0C 1A F8", generale.sendObdRequest("01 0C", port, True, 0, 5))
+            Assert.Contains("61 02 5A", generale.sendObdRequest("2102", port, True, 100, 0))
+            Assert.Contains("61 02 5A", generale.sendObdRequest("21 02", port, True, 0, 5))
             port.Close()
         End Using
     End Sub

@@ -16,6 +16,9 @@ Public Class DecodificaTests
         Assert.Equal("NO DATA", regole.HexToDec("NO DATA"))
         Assert.Equal("AB", regole.HexToChar("41 42"))
         Assert.Equal("AB", regole.HexToAscii("00 41 0D 42"))
+        ' A VIN is 17 bytes, longer than any number: decoded pair by pair all the same.
+        Assert.Equal("ZFA19900005123456", regole.HexToAscii("00 5A 46 41 31 39 39 30 30 30 30 35 31 32 33 34 35 36"))
+        Assert.Equal("5A 4G", regole.HexToAscii("5A 4G"))
         Assert.Equal("-50", regole.PosizioneHex("FFCE"))
         Assert.Equal("50", regole.PosizioneHex("0032"))
         Assert.Equal("-50", regole.PosizioneHexRange("0A0BFFCE", "4;4"))
