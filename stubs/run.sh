@@ -62,6 +62,16 @@ if [ "${ZENROVEX_NO_ADAPTER:-0}" != 1 ]; then
   PIDS+=($!)
   for i in $(seq 1 20); do [ -e "$ZENROVEX_ADAPTER_PORT" ] && break; sleep 0.2; done
 fi
+# Browser-engine stand-in (stubs/browser, see README.md): with MONO_BROWSER_ENGINE=webkit Mono's
+# WebBrowser loads the assembly mono-webkit (found on MONO_PATH); each page goes to
+# $STATE/browser-N-NAME.html.
+BROWSER_DLL="$STUBS/browser/bin/mono-webkit.dll"
+if [ ! -f "$BROWSER_DLL" ] || [ -n "$(find "$STUBS/browser" -maxdepth 1 -newer "$BROWSER_DLL" \( -name '*.vb' -o -name '*.vbproj' \))" ]; then
+  dotnet build "$STUBS/browser/browser.vbproj" -o "$STUBS/browser/bin" -nologo -v q >/dev/null || { echo "browser stand-in build failed"; exit 1; }
+fi
+rm -f "$STATE"/browser-*.html
+export MONO_BROWSER_ENGINE=webkit
+export MONO_PATH="$STUBS/browser/bin${MONO_PATH:+:$MONO_PATH}"
 # The machine's own serial ports (the VM console) stay silent, and Mono's ReadExisting then blocks
 # for ever: ptyfix.so makes them busy, so the program's port search skips them.
 export ZENROVEX_HIDE_PORTS="${ZENROVEX_HIDE_PORTS-$(ls /dev/ttyS* 2>/dev/null | tr '\n' ':')}"
