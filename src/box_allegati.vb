@@ -30,7 +30,7 @@ Public Class box_allegati
     Private Sub gv_allegati_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_allegati.CellDoubleClick
         If e.ColumnIndex = 0 Then
             Dim l_riga As DataRowView = Me.gv_allegati.Rows(e.RowIndex).DataBoundItem
-            Dim dv As New DataView
+            Dim dv As New DataView(variabili.dt_allegati)
             Dim percorso As String = ""
             Dim f As New FolderBrowserDialog
             f.Description = "Seleziona la cartella dove salvare il file"
@@ -41,12 +41,11 @@ Public Class box_allegati
             If percorso = "" Then Exit Sub
             Select Case variabili.tipo_servizio
                 Case generale.tipo_servizio.BANCADATI
-                    variabili.dt_allegati.DefaultView.RowFilter = "file_nomefile='" & l_riga("file_nomefile").ToString.Replace("'", "''") & "' and bancadati=" & variabili.id_scheda
+                    dv.RowFilter = "file_nomefile='" & l_riga("file_nomefile").ToString.Replace("'", "''") & "' and bancadati=" & variabili.id_scheda
                 Case generale.tipo_servizio.ANOMALIE
-                    variabili.dt_allegati.DefaultView.RowFilter = "file_nomefile='" & l_riga("file_nomefile").ToString.Replace("'", "''") & "' and anomalia=" & variabili.id_scheda
+                    dv.RowFilter = "file_nomefile='" & l_riga("file_nomefile").ToString.Replace("'", "''") & "' and anomalia=" & variabili.id_scheda
 
             End Select
-            dv = variabili.dt_allegati.DefaultView
 
             If dv.Count > 0 Then 'c'è il file
 
