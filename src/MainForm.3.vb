@@ -326,6 +326,7 @@ Partial Public Class MainForm
         ' The second argument is 0 for faults and 1 for data sheets.
         If generale.verificopermessoscheda(My.Settings.id_utente, If(variabili.tipo_servizio = generale.tipo_servizio.ANOMALIE, 0, 1), variabili.id_scheda) = False Then
             WebBrowser1.Visible = False
+            bt_displayscheda_allegati.Visible = False
             Me.Show()
         Else
             WebBrowser1.Visible = True

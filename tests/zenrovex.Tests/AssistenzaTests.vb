@@ -207,24 +207,27 @@ Public Class AssistenzaTests
                                Dim main = Apri()
                                Interfaccia.Gestore(main, "bt_assistenza_anomalie_Click")
                                Fiat_Punto_199A3000(main)
-                               ' 7004 is not readable by user 501.
+                               ' 7001 is readable by user 501: its page holds the vehicle header table, then the sheet.
+                               main.li_elencoschede.SelectedValue = 7001
+                               Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
+                               Assert.True(main.pn_displayscheda.Visible)
+                               Assert.True(main.WebBrowser1.Visible)
+                               Dim pagina = main.WebBrowser1.DocumentText
+                               Assert.StartsWith("<table border=""2""  bodercolor=""black"" ><tr><td><b>MARCA:</b></td><td>FIAT</td>", pagina)
+                               Assert.Contains("<td><b>COD.MOTORE:</b></td><td>199A3000</td>", pagina)
+                               Assert.Contains("<td>P0087 PRESSIONE RAIL TROPPO BASSA</td><td><b>ID SCHEDA:</b></td><td>7001</td></tr></table><b>Descrizione problema</b></br><br>P0087 Pressione rail bassa</br><p>Il motore si spegne in accelerazione.</p>", pagina)
+                               Assert.EndsWith("<b> Soluzione</b></br></br><p>Sostituire il filtro gasolio e verificare la pompa.</p>", pagina)
+                               Assert.True(main.bt_displayscheda_allegati.Visible)
+
+                               ' 7004 is not: the view is hidden, and so is the attachments button of the sheet before.
+                               Interfaccia.Gestore(main, "bt_master_indietro_Click")
+                               Assert.True(main.pn_seleziona_scheda.Visible)
                                main.li_elencoschede.SelectedValue = 7004
                                Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
                                Assert.True(main.pn_displayscheda.Visible)
                                Assert.False(main.WebBrowser1.Visible)
+                               Assert.False(main.bt_displayscheda_allegati.Visible)
                                Assert.Equal("B1234 Compressore clima non attivo", variabili.nome_scheda)
-
-                               ' 7001 is: the view is shown and the sheet goes to WebBrowser1, whose Document is
-                               ' Nothing under Mono, so Document.Write throws there (followed through the code).
-                               Interfaccia.Gestore(main, "bt_master_indietro_Click")
-                               Assert.True(main.pn_seleziona_scheda.Visible)
-                               main.li_elencoschede.SelectedValue = 7001
-                               Dim errore = Assert.Throws(Of TargetInvocationException)(Sub() Interfaccia.Gestore(main, "li_elencoschede_DoubleClick"))
-                               Assert.IsType(Of NullReferenceException)(errore.InnerException)
-                               Assert.Null(main.WebBrowser1.Document)
-                               Assert.Equal("7001", variabili.id_scheda)
-                               main.pn_displayscheda.Visible = True
-                               Assert.True(main.WebBrowser1.Visible)
                            End Sub)
     End Sub
 
@@ -233,19 +236,27 @@ Public Class AssistenzaTests
         Dim cartella = IO.Path.Combine(IO.Path.GetTempPath, "allegati_" & DateTime.Now.Ticks)
         IO.Directory.CreateDirectory(cartella)
         Interfaccia.Esegui(Sub()
-                               Apri()
-                               ' What carica_pannello_displayscheda fetches after its browser step.
-                               variabili.tipo_servizio = generale.tipo_servizio.BANCADATI
-                               variabili.id_scheda = "8001"
-                               variabili.dt_allegati = generale.get_allegati("BANCADATI", variabili.id_scheda)
-                               Dim box = MyProject.Forms.box_allegati
-                               box.Show()
+                               Dim main = Apri()
+                               Interfaccia.Gestore(main, "bt_assistenza_privifen_Click")
+                               Fiat_Punto_199A3000(main)
+                               ' Technical sheet 8001: header table, its text and its gallery, then its attachments.
+                               main.li_elencoschede.SelectedValue = 8001
+                               Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
+                               Dim pagina = main.WebBrowser1.DocumentText
+                               Assert.Contains("<td>SCHEMA CENTRALINA EDC16C39</td><td><b>ID SCHEDA:</b></td><td>8001</td></tr></table><p>Piedinatura della centralina.</p><br />", pagina)
+                               Assert.EndsWith("<img src=""http://www.workshop-data.example/immagini/schede/edc16_retro.jpg"">", pagina)
+                               Assert.True(main.bt_displayscheda_allegati.Visible)
+                               Interfaccia.Gestore(main, "bt_displayscheda_allegati_Click")
                                Interfaccia.Attendi()
+                               Dim box = MyProject.Forms.box_allegati
+                               Assert.True(box.Visible)
                                Dim nomi = box.gv_allegati.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToList
                                Assert.Equal({"connettore_a.txt", "piedinatura_edc16.txt"}, nomi)
                                ConPercorso(cartella, Sub() Interfaccia.Gestore(box, "gv_allegati_CellDoubleClick", New DataGridViewCellEventArgs(0, nomi.IndexOf("piedinatura_edc16.txt"))))
                                Interfaccia.Attendi()
                                Assert.Equal("File salvato con successo", Interfaccia.Messaggi.Last)
+                               ' The window still lists every attachment.
+                               Assert.Equal(nomi, box.gv_allegati.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
                            End Sub)
         Dim originale = IO.Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "service", "allegati", "piedinatura_edc16.txt")
         Assert.Equal(IO.File.ReadAllBytes(originale), IO.File.ReadAllBytes(IO.Path.Combine(cartella, "piedinatura_edc16.txt")))
