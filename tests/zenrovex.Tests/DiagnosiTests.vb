@@ -60,6 +60,7 @@ Public Class DiagnosiTests
                        Interfaccia.Gestore(main, "lb_identificazione_impianto_Click")
                        Assert.True(main.pn_boxidentificativi.Visible)
                        Assert.Equal(1, variabili.id_identificativo_impianto)
+                       Assert.StartsWith("<html><body><h3>Bosch EDC16C39 - ricambio 55195887</h3>", main.WebBrowser_descrizioneidentificativo.DocumentText)
                    End Sub)
     End Sub
 
@@ -112,11 +113,9 @@ Public Class DiagnosiTests
                        Assert.Equal({"11", "12"}, errori.Select(Function(r) r("id_errore").ToString))
                        Assert.Contains("LETTURA ERRORI", Log)
 
-                       ' Clicking an error loads its extended description into the browser (Mono's
-                       ' WebBrowser has no engine: followed through the filter it leaves).
+                       ' Clicking an error loads its extended description into the browser.
                        Interfaccia.Gestore(main, "gv_listaerrori_CellClick", New DataGridViewCellEventArgs(1, 1))
-                       Assert.Equal("id=12", variabili.ds_configurazione.Tables("impianto_errori").DefaultView.RowFilter)
-                       Assert.Contains("<h3>P0251</h3>", generale.get_descrizioneestesa("12", generale.tipo_pagina.PAGINA_ERRORI))
+                       Assert.StartsWith("<html><body><h3>P0251</h3><p>Circuito del regolatore", main.WebBrowser_errori.DocumentText)
 
                        ' The page's function buttons send their commands; clearing shows its message.
                        Assert.Equal({"Lettura errori", "Cancellazione errori"}, main.pn_pannelloerrori_pulsanti.Controls.OfType(Of Button).Select(Function(b) b.Text))

@@ -164,16 +164,17 @@ Public Class StrumentiTests
                        Assert.True(main.bt_selezionaauto_connessioni.Visible)
                        Assert.True(main.bt_selezionaauto_poweronoff.Visible)
 
-                       ' Connectors of instrument 1 and plant 901; their descriptions go to a
-                       ' WebBrowser, which shows nothing under Mono. .NET Framework refuses a
-                       ' DataSource on a sorted ComboBox (Mono takes it unsorted).
+                       ' Connectors of instrument 1 and plant 901, each with its description page.
+                       ' .NET Framework refuses a DataSource on a sorted ComboBox (Mono takes it unsorted).
                        Assert.False(main.dp_connettori.Sorted)
                        Interfaccia.Gestore(main, "bt_paginaselezionaauto_connessioni_Click")
                        Assert.True(main.pn_connessioni_strumento.Visible)
                        Assert.Equal({"Presa OBD", "Connettore centralina"}, main.dp_connettori.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("nome"))))
                        Assert.Equal(1, main.dp_connettori.SelectedValue)
+                       Assert.Equal("<p>Presa OBD sotto il volante.</p>", main.web_browser_connettore.DocumentText)
                        main.dp_connettori.SelectedIndex = 1
                        Interfaccia.Gestore(main, "dp_connettori_SelectionChangeCommitted")
+                       Assert.Equal("<p>Collegare il cavo diretto alla centralina.</p>", main.web_browser_connettore.DocumentText)
                        Interfaccia.Gestore(main, "bt_close_panel_connettori_Click")
                        Assert.False(main.pn_connessioni_strumento.Visible)
 
