@@ -5,12 +5,6 @@ Imports zenrovex.My
 ' adapter stand-in that stubs/run.sh starts on ZENROVEX_ADAPTER_PORT.
 Public Class AdattatoreTests
 
-    Private Shared Function Porta() As String
-        Dim p = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
-        Assert.False(String.IsNullOrEmpty(p), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
-        Return p
-    End Function
-
     ' Runs azione with the adapter's port and speed in the settings, then puts the old ones back.
     Private Shared Sub ConPorta(porta As String, azione As Action)
         Dim vecchiaPorta = MySettings.Default.seriale_porta
@@ -28,7 +22,7 @@ Public Class AdattatoreTests
 
     <Fact>
     Public Sub Cercaseriale_trova_la_porta_dell_adattatore()
-        Dim p = Porta()
+        Dim p = Interfaccia.Porta()
         ' Drops the replies an earlier request sent without reading (power on/off) left on the line.
         Using port As New SerialPort(p, 38400)
             port.Open()
@@ -44,7 +38,7 @@ Public Class AdattatoreTests
 
     <Fact>
     Public Sub Get_numeroseriale_legge_il_seriale_di_12_caratteri()
-        ConPorta(Porta(), Sub()
+        ConPorta(Interfaccia.Porta(), Sub()
                               Dim seriale = generale.get_numeroseriale()
                               Assert.Matches("^[A-Z0-9]{12}$", seriale)
                           End Sub)
@@ -52,7 +46,7 @@ Public Class AdattatoreTests
 
     <Fact>
     Public Sub SendObdRequest_riceve_la_risposta_a_riga_e_a_caratteri()
-        Using port As New SerialPort(Porta(), 38400)
+        Using port As New SerialPort(Interfaccia.Porta(), 38400)
             port.ReadTimeout = 2000
             Assert.Contains("61 02 5A", generale.sendObdRequest("2102", port, True, 100, 0))
             Assert.Contains("61 02 5A", generale.sendObdRequest("21 02", port, True, 0, 5))

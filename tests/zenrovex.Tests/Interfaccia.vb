@@ -73,12 +73,18 @@ Public Class Interfaccia
         Return If(IO.File.Exists(log), IO.File.ReadAllLines(log).ToList, New List(Of String))
     End Function
 
+    ' The adapter stand-in's port, which stubs/run.sh exports.
+    Public Shared Function Porta() As String
+        Dim p = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
+        Assert.False(String.IsNullOrEmpty(p), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
+        Return p
+    End Function
+
     ' Runs corpo on its own UI thread with the adapter's port in the settings and the diagnosis of
     ' instrument 1 on plant 901 open on its home page (INFO ECU), as a licensed vehicle selection
     ' leaves it; then stops the page timers and leaves the settings as they were.
     Public Shared Sub InDiagnosi(corpo As Action(Of MainForm))
-        Dim porta = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
-        Assert.False(String.IsNullOrEmpty(porta), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
+        Dim porta = Interfaccia.Porta()
         Dim s = zenrovex.My.MySettings.Default
         Dim vecchiaPorta = s.seriale_porta, vecchiaVelocita = s.seriale_velocita
         s.user_id = "officina1"

@@ -5,12 +5,6 @@ Imports zenrovex.My
 ' the adapter stand-in that stubs/run.sh starts on ZENROVEX_ADAPTER_PORT.
 Public Class StrumentiTests
 
-    Private Shared Function Porta() As String
-        Dim p = Environment.GetEnvironmentVariable("ZENROVEX_ADAPTER_PORT")
-        Assert.False(String.IsNullOrEmpty(p), "ZENROVEX_ADAPTER_PORT is not set: run the tests through stubs/run.sh")
-        Return p
-    End Function
-
     ' Runs the body as officina1 on a UI thread of its own, then puts the serial settings back.
     Private Shared Sub ComeUtente(corpo As Action)
         Dim s = MySettings.Default
@@ -38,9 +32,9 @@ Public Class StrumentiTests
         Interfaccia.Gestore(main, "bt_manin_strumenti_Click")
         ' Instrument 1 forces /dev/ttyUSB7; stubs/run.sh links the adapter at the next free number
         ' when that name is taken, so the instrument's port is set to the adapter's then.
-        If Porta() <> "/dev/ttyUSB7" Then
+        If Interfaccia.Porta() <> "/dev/ttyUSB7" Then
             For Each r As DataRow In variabili.dt_strumenti.Select("id_strumento=1")
-                r("seriale_nomeporta") = Porta()
+                r("seriale_nomeporta") = Interfaccia.Porta()
             Next
         End If
         Return main
@@ -73,7 +67,7 @@ Public Class StrumentiTests
                        Interfaccia.Attendi()
                        Assert.Equal("1", variabili.id_strumento)
                        Assert.True(s.forza_porta)
-                       Assert.Equal(Porta(), s.seriale_porta)
+                       Assert.Equal(Interfaccia.Porta(), s.seriale_porta)
                        Assert.Equal(38400, s.seriale_velocita)
                        Assert.False(s.attiva_debug)
                        Assert.Contains("AT@2", Interfaccia.Ricevuti().Skip(prima))
@@ -88,7 +82,7 @@ Public Class StrumentiTests
                        Pulsante(main, "2").PerformClick()
                        Interfaccia.Attendi()
                        Assert.Equal("2", variabili.id_strumento)
-                       Assert.Equal(Porta(), s.seriale_porta)
+                       Assert.Equal(Interfaccia.Porta(), s.seriale_porta)
                        Assert.True(s.attiva_debug)
                        Assert.Equal({"ATH1", "ATZ", "AT@2"}, Interfaccia.Ricevuti().Skip(prima))
                        Assert.Empty(Interfaccia.Messaggi)
@@ -99,8 +93,8 @@ Public Class StrumentiTests
     <Fact>
     Public Sub Scelta_strumento_senza_adattatore_dice_che_non_e_collegato()
         ' The adapter's port is taken away for a while, as when the adapter is not plugged in.
-        Dim via = Porta() & "-spento"
-        IO.File.Move(Porta(), via)
+        Dim via = Interfaccia.Porta() & "-spento"
+        IO.File.Move(Interfaccia.Porta(), via)
         Try
             ComeUtente(Sub()
                            Dim main = PannelloStrumenti()
@@ -112,7 +106,7 @@ Public Class StrumentiTests
                            Assert.True(main.pn_selezione_strumento.Visible)
                        End Sub)
         Finally
-            IO.File.Move(via, Porta())
+            IO.File.Move(via, Interfaccia.Porta())
         End Try
     End Sub
 
@@ -133,7 +127,7 @@ Public Class StrumentiTests
         ComeUtente(Sub()
                        ' Behind the licence: instrument 1 chosen, coming from the instrument panel.
                        Dim s = MySettings.Default
-                       s.seriale_porta = Porta()
+                       s.seriale_porta = Interfaccia.Porta()
                        s.seriale_velocita = 38400
                        variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI
                        variabili.id_strumento = "1"
