@@ -484,6 +484,8 @@ Partial Public Class MainForm
 
 #Region "Strumento"
     Private Sub listview_elencoauto_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles listview_elencoauto.DrawItem
+        ' An empty list is drawn with index -1: there is no item to draw.
+        If e.Index < 0 Then Exit Sub
         Dim cc2 As New Color
         cc2 = Nothing
         cc2 = Color.FromArgb(159, 202, 197)
@@ -512,6 +514,7 @@ Partial Public Class MainForm
             Dim colore_rectangle = New System.Drawing.SolidBrush(cc2)
             ' Disegna un rettangolo ad occupare l'intera voce
             e.Graphics.FillRectangle(colore_rectangle, e.Bounds)
+            colore_rectangle.Dispose()
 
             ' Sovrascrive il testo sul rettangolo cambiando colore
             e.Graphics.DrawString(listview_elencoauto.Items(e.Index).ToString, e.Font, Brushes.Black, 0,
@@ -525,7 +528,8 @@ Partial Public Class MainForm
         Dim riga As DataRowView
         Dim colore_sfondo_ibra As New Color
         ' The items must be DataRowView objects from a source with a nome column, or the cast or
-        ' the lookup throws.
+        ' the lookup throws. An empty list is drawn with index -1: there is no item to draw.
+        If e.Index < 0 Then Exit Sub
         riga = CType(li_elencoschede.Items.Item(e.Index), DataRowView)
 
         colore_sfondo_ibra = Color.FromArgb(159, 202, 197)

@@ -295,8 +295,9 @@ Partial Public Class MainForm
             dp_ticket_impianto.DisplayMember = "nome"
             dp_ticket_impianto.ValueMember = "id"
             dp_ticket_impianto.DataSource = dt_impianto
-            If variabili.id_impianto_ticket > 0 And dp_ticket_impianto.ValueMember.Contains(variabili.id_impianto_ticket) Then
-                dp_ticket_impianto.SelectedValue = variabili.id_impianto_ticket
+            If variabili.id_impianto_ticket > 0 AndAlso dt_impianto.Select("id=" & variabili.id_impianto_ticket).Length > 0 Then
+                ' As the table's Integer id: Mono's combo finds no value of another type.
+                dp_ticket_impianto.SelectedValue = CInt(variabili.id_impianto_ticket)
             End If
         End If
     End Sub
@@ -381,6 +382,8 @@ Partial Public Class MainForm
 
             Select Case variabili.tipo_servizio
                 Case generale.tipo_servizio.ANOMALIE
+                    ' A sheet that is not found or not shown has no attachments, not the last one's.
+                    variabili.dt_allegati = New DataTable
                     ds_allegati = generale.get_schedaanomalia(variabili.id_scheda)
                     If ds_allegati.Tables(0).Rows.Count > 0 Then
                         ' The sheet is shown only if it is active either globally or for users;
@@ -506,13 +509,14 @@ Partial Public Class MainForm
             row("id") = 0
             row("nome") = "***Tutti***"
             dt_impianto.Rows.InsertAt(row, 0)
-            If dt_impianto.Rows.Count > 0 Then
+            ' Shown only when the system has plants besides the "***Tutti***" row.
+            If dt_impianto.Rows.Count > 1 Then
                 dp_selezionascheda_impianto.Visible = True
                 dp_selezionascheda_impianto.DisplayMember = "nome"
                 dp_selezionascheda_impianto.ValueMember = "id"
                 dp_selezionascheda_impianto.DataSource = dt_impianto
             Else
-                dp_selezionascheda_impianto.Visible = True
+                dp_selezionascheda_impianto.Visible = False
             End If
         End If
 

@@ -215,17 +215,21 @@ Partial Public Class MainForm
             dssimula.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
             dt_rispostaform = invia_comandi(SerialPort1, dssimula.Tables(dssimula.Tables.Count - 1))
         Next
-        ' There is no Try here. A failing command or an empty reply ends the loop, and the
-        ' background timer is not restarted.
+        ' A failing command or an empty reply shows an error for its parameter only; the others
+        ' are still read and the background timer is restarted.
         For Each rigafunzione As DataRow In dsmisto.Tables("funzioni_parametri").Rows
 
-            dssimula.Tables.Add(get_costruiscicomandi(rigafunzione("funzione"), dsmisto))
-            pippo = rigafunzione("funzione")
-            dtrisposta = invia_comandi(SerialPort1, dssimula.Tables(dssimula.Tables.Count - 1))
-            Dim drrisposta As DataRow = dtrisposta.AsEnumerable.Last
+            Try
+                dssimula.Tables.Add(get_costruiscicomandi(rigafunzione("funzione"), dsmisto))
+                pippo = rigafunzione("funzione")
+                dtrisposta = invia_comandi(SerialPort1, dssimula.Tables(dssimula.Tables.Count - 1))
+                Dim drrisposta As DataRow = dtrisposta.AsEnumerable.Last
 
-            pippo = pulisci_stringa_risposta(drrisposta("comando_id"), rigafunzione("funzione"), dsmisto.Tables("funzioni_comandi_bonifica"), drrisposta("risposta").ToString)
-            pippo = applica_regole(pippo, ds_configurazione, rigafunzione("funzione"), drrisposta("comando_id"), drrisposta("risposta").ToString, dssimula, Nothing, dtrisposta, dt_rispostaform)
+                pippo = pulisci_stringa_risposta(drrisposta("comando_id"), rigafunzione("funzione"), dsmisto.Tables("funzioni_comandi_bonifica"), drrisposta("risposta").ToString)
+                pippo = applica_regole(pippo, ds_configurazione, rigafunzione("funzione"), drrisposta("comando_id"), drrisposta("risposta").ToString, dssimula, Nothing, dtrisposta, dt_rispostaform)
+            Catch ex As Exception
+                pippo = "ERROR - "
+            End Try
             'trova il valore corrispondenfte nella rispostae lo pianta nella riga corrispondente alla funzione.
             dt_funzione_incorso.Rows.Find(get_funzioneTofunzionebase(rigafunzione("funzione"), dsmisto.Tables("rel_funzione_funzionebase")))("valore") = pippo
         Next
@@ -246,7 +250,7 @@ Partial Public Class MainForm
         Dim btn As New Button
 
         Dim dt_funzioni_errori As DataTable = ds_configurazione.Tables("funzioni_errori")
-        Dim id_elimina_errori As String = ""
+        Dim id_elimina_errori As String = "0"
         pn_pannelloerrori_pulsanti.Controls.Clear()
         For Each roww As DataRow In dt_funzioni_errori.Rows
             AddNewButton(roww("nome_funzionebase"), roww("funzione_base"), pn_pannelloerrori_pulsanti, Me.Location)

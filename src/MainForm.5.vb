@@ -449,6 +449,8 @@ Partial Public Class MainForm
                     ' A forms timer ticks on the UI thread, so this pause of timeout milliseconds
                     ' per row freezes the form while it lasts.
                     System.Threading.Thread.Sleep(dr_riga("timeout"))
+                    ' An error shows this row's cleaned reply, if there is one, not the row before's.
+                    risposta_pulita_current = ""
 
                     Try
 
@@ -494,6 +496,8 @@ Partial Public Class MainForm
                     If dr_current("regolazione") = True Or dr_current("regolazione_char") = True Then
 
 
+                        ' These commands are sent without reading the reply, so the value shown is
+                        ' the one the regulated command sets.
                         risposta_pulita_current = applica_regole(dr_current("comando").ToString, ds_configurazione, dr_current("funzione"), dr_current("comando_id"), risposta_str_current, Nothing, dt_ripetitivi, Nothing, Nothing)
 
                         datagridview_settextbox(If(pagina_current = generale.tipo_pagina.PAGINA_CONFIGURAZIONI, gv_paginaconfigurazioni_pulsanti, If(pagina_current = generale.tipo_pagina.PAGINA_ATTUATORI, gv_paginaattuatori_pulsanti, gv_paginasimulazioni_pulsanti)), "valore", risposta_pulita_current, get_funzioneTofunzionebase(debug_id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase")))

@@ -7,6 +7,8 @@ Partial Public Class MainForm
   Inherits System.Windows.Forms.Form
 
   Private Sub gv_paginasimulazioni_pulsanti_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_paginasimulazioni_pulsanti.CellClick
+    ' The header row reports index -1 and has no bound item.
+    If e.RowIndex < 0 Then Exit Sub
     Dim drv As DataRowView = CType(gv_paginasimulazioni_pulsanti.Rows(e.RowIndex).DataBoundItem, DataRowView)
 
     ' Column 0 toggles the function. The cell colour is set to the new state before the active
@@ -41,6 +43,7 @@ Partial Public Class MainForm
   End Sub
 
   Private Sub gv_listaparametri_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_listaparametri.CellClick
+    If e.RowIndex < 0 Then Exit Sub
     Dim drv As DataRowView
     Dim cella As New DataGridViewCheckBoxCell
 
@@ -122,9 +125,7 @@ Partial Public Class MainForm
 
     If risultato = DialogResult.OK Then
       Dim percorso As String = OpenFileDialog1.FileName
-      ' Length is narrowed with CInt before the size check, so a file over Int32.MaxValue bytes
-      ' (about 2.1 GB) throws OverflowException here.
-      Dim dimensione As Integer = CInt(New System.IO.FileInfo(OpenFileDialog1.FileName).Length)
+      Dim dimensione As Long = New System.IO.FileInfo(OpenFileDialog1.FileName).Length
       ' The limit is 10,000,000 bytes in decimal megabytes, matching the 10 MB message.
       If dimensione > 10000000 Then
         MsgBox("Il file selezionato supera i 10Mb", MsgBoxStyle.OkOnly)
@@ -136,6 +137,8 @@ Partial Public Class MainForm
           rw.Item("nomefile") = System.IO.Path.GetFileName(percorso.ToString)
           rw.Item("path_orig") = percorso
           rw.Item("stream") = Convertfile(percorso.ToString)
+          ' A file that can't be read (the message is shown) is not attached.
+          If rw.IsNull("stream") Then Exit Sub
           variabili.dt_fileticket.Rows.Add(rw)
           ' Green on Panel2 marks that an attachment is loaded.
           Panel2.BackColor = Color.Green
@@ -345,13 +348,13 @@ Partial Public Class MainForm
 
   Private Sub bt_selezionaauto_impianto_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_impianto.Click
     variabili.stato_selezionaauto = 5
-    bt_Selezionauato_sistema.Visible = False
+    bt_Selezionauato_sistema.Visible = True
     bt_selezionaauto_impianto.Visible = False
     bt_selezionaauto_avvia.Visible = False
     bt_selezionaauto_connessioni.Visible = False
     bt_selezionaauto_apriticket.Visible = False
     bt_selezionaauto_poweronoff.Visible = False
-    Call datab_selezionaauto(variabili.id_Selezionaauto_impianto, generale.tipo_richiesta.IMPIANTO)
+    Call datab_selezionaauto(variabili.id_Selezionaauto_sistema, generale.tipo_richiesta.IMPIANTO)
   End Sub
 
   Private Sub bt_selezionaauto_avvia_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_avvia.Click
@@ -370,6 +373,7 @@ Partial Public Class MainForm
   End Sub
 
   Private Sub gv_paginaconfigurazioni_pulsanti_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_paginaconfigurazioni_pulsanti.CellClick
+    If e.RowIndex < 0 Then Exit Sub
     Dim drv As DataRowView = CType(gv_paginaconfigurazioni_pulsanti.Rows(e.RowIndex).DataBoundItem, DataRowView)
 
     ' Same toggle, colours and byte steps as the simulation grid.
@@ -400,6 +404,7 @@ Partial Public Class MainForm
   End Sub
 
   Private Sub gv_paginaattuatori_pulsanti_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_paginaattuatori_pulsanti.CellClick
+    If e.RowIndex < 0 Then Exit Sub
     Dim drv As DataRowView = CType(gv_paginaattuatori_pulsanti.Rows(e.RowIndex).DataBoundItem, DataRowView)
 
     ' Same toggle, colours and byte steps as the simulation grid.

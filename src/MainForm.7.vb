@@ -109,6 +109,8 @@ Partial Public Class MainForm
 
     Private Sub li_elencoschede_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles li_elencoschede.DoubleClick
 
+        ' An empty list, or no sheet selected, opens nothing.
+        If li_elencoschede.SelectedIndex < 0 Then Exit Sub
         id_scheda = li_elencoschede.SelectedValue
         ' Needs an item to be selected. The display name is taken from the second column of the
         ' bound item.

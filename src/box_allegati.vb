@@ -28,7 +28,7 @@ Public Class box_allegati
     End Sub
 
     Private Sub gv_allegati_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gv_allegati.CellDoubleClick
-        If e.ColumnIndex = 0 Then
+        If e.ColumnIndex = 0 And e.RowIndex >= 0 Then
             Dim l_riga As DataRowView = Me.gv_allegati.Rows(e.RowIndex).DataBoundItem
             Dim dv As New DataView(variabili.dt_allegati)
             Dim percorso As String = ""
@@ -49,21 +49,26 @@ Public Class box_allegati
 
             If dv.Count > 0 Then 'c'è il file
 
-                Dim myClient As Net.WebClient = New Net.WebClient
-                Dim id_file As String = CStr(dv(0).Item("id"))
-                Dim nome_file As String = IO.Path.GetFileName(CStr(dv(0).Item("file_nomefile")))
-                If nome_file = "" OrElse nome_file = "." OrElse nome_file = ".." Then Exit Sub
-                Dim destinazione As String = IO.Path.Combine(percorso, nome_file)
-                Select Case variabili.tipo_servizio
-                    Case generale.tipo_servizio.BANCADATI
-                        myClient.DownloadFile("http://service.example/download.ashx?id=" & id_file & "&tipo=BANCADATI&id_cliente=" & My.Settings.user_id.ToString & "&password=" & My.Settings.password, destinazione)
-                        MsgBox("File salvato con successo")
+                Using myClient As Net.WebClient = New Net.WebClient
+                    Dim id_file As String = CStr(dv(0).Item("id"))
+                    Dim nome_file As String = IO.Path.GetFileName(CStr(dv(0).Item("file_nomefile")))
+                    If nome_file = "" OrElse nome_file = "." OrElse nome_file = ".." Then Exit Sub
+                    Dim destinazione As String = IO.Path.Combine(percorso, nome_file)
+                    Try
+                        Select Case variabili.tipo_servizio
+                            Case generale.tipo_servizio.BANCADATI
+                                myClient.DownloadFile("http://service.example/download.ashx?id=" & id_file & "&tipo=BANCADATI&id_cliente=" & My.Settings.user_id.ToString & "&password=" & My.Settings.password, destinazione)
+                                MsgBox("File salvato con successo")
 
-                    Case generale.tipo_servizio.ANOMALIE
-                        myClient.DownloadFile("http://service.example/download.ashx?id=" & id_file & "&tipo=ANOMALIA&id_cliente=" & My.Settings.user_id.ToString & "&password=" & My.Settings.password, destinazione)
-                        MsgBox("File salvato con successo!")
+                            Case generale.tipo_servizio.ANOMALIE
+                                myClient.DownloadFile("http://service.example/download.ashx?id=" & id_file & "&tipo=ANOMALIA&id_cliente=" & My.Settings.user_id.ToString & "&password=" & My.Settings.password, destinazione)
+                                MsgBox("File salvato con successo!")
 
-                End Select
+                        End Select
+                    Catch ex As Net.WebException
+                        MsgBox("Download non riuscito: " & ex.Message)
+                    End Try
+                End Using
             End If
         End If
 

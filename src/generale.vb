@@ -10,7 +10,9 @@ Public Class generale
     Public Shared Function Checkinternetconnection() As Boolean
         Try
             Dim ws As New ServiceReference1.ServiceClient
-            Return ws.isconnected
+            Dim connesso As Boolean = ws.isconnected
+            ws.Close()
+            Return connesso
         Catch
             Return False
         End Try
@@ -690,7 +692,7 @@ Public Class generale
     Public Shared Function invia_commandi_array(ByRef serialport As System.IO.Ports.SerialPort, ByVal delay_char As Integer, ByVal delay_line As Integer, cmd As ArrayList) As String
         Dim risposta As String = ""
         For i = 0 To cmd.Count - 1
-            risposta &= sendObdRequest(cmd(i), serialport, True, delay_char, delay_line)
+            risposta &= sendObdRequest(cmd(i), serialport, True, delay_line, delay_char)
             Thread.Sleep(delay_line)
         Next
         Return risposta
@@ -1013,7 +1015,8 @@ Public Class generale
         Dim parentesitonde As String()
         Dim risultato As String
 
-        If parentesiquadre.Count > 0 Then
+        ' Count > 1 means at least one bracket (GetComandiParentesi leaves a trailing slot).
+        If parentesiquadre.Count > 1 Then
 
             If InStr(parentesiquadre(0).ToString, "POSIZIONEHEXRANGE") <> 0 Then
                 'estraggo i parametri
@@ -1112,7 +1115,7 @@ Public Class generale
                     parentesitonde = GetParametriParentesirotonde(parentesiquadre(0))
 
                     'eseguo la funzione sulla risposta estrapolata dai parametri
-                    Dim custom_function_resultparam As String = regole.PosizioneHexdelphi3(parentesitonde(0), parentesitonde(1), parentesitonde(2))
+                    Dim custom_function_resultparam As String = regole.PosizioneHexdelphi2012(parentesitonde(0), parentesitonde(1), parentesitonde(2))
 
                     'inferisco il valore con [sin(x)]
                     risultato = custom_function_resultparam
@@ -1332,7 +1335,7 @@ Public Class generale
     Public Shared Function componi_string_start(ByVal str As String, ByVal da As Integer, posizioni() As String)
         Dim risposta As String = ""
         str = str.Replace(" ", "").Replace(":", "0") 'tolgo tutti gli spazi e sovrascivo due puntini con un 0
-        str = str.Substring(da, str.Length - 1)
+        str = str.Substring(da, str.Length - da)
         For i = 0 To str.Length - 1
             If posizioni.Contains(i / 2) Then
                 risposta = risposta + str.Substring(i, 2)
@@ -1968,9 +1971,9 @@ Public Class generale
         End If
 
         Dim waitingForResponse As Boolean = lettura
-        ' There is no overall limit: the loop ends only when '>' arrives. Each Read blocks up to
-        ' port.ReadTimeout. With ReadTimeout -1 a silent adapter blocks the call forever; with a
-        ' finite value the loop keeps retrying.
+        ' There is no overall limit: the loop ends when '>' arrives or the port fails. Each Read
+        ' blocks up to port.ReadTimeout. With ReadTimeout -1 a silent adapter blocks the call
+        ' forever; with a finite value the loop keeps retrying.
         Do While waitingForResponse
 
 
@@ -1986,7 +1989,9 @@ Public Class generale
 
             Catch ex As Exception
 
-                result = result & System.Text.Encoding.Default.GetString(buf, 0, toread)
+                ' A read timeout leaves the answer as it is and reads again; any other port
+                ' error ends the wait.
+                If Not TypeOf ex Is TimeoutException Then waitingForResponse = False
 
                 toread = 0
             End Try
@@ -2460,7 +2465,7 @@ Public Class generale
         debug_id_funzione = get_funzionefromfunzioenbase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase"))
         ds_comandi_controesegui.Tables.Clear()
         ds_configurazione.Tables("funzioni_simulazione").DefaultView.RowFilter = "funzione=" & debug_id_funzione
-        For Each r As DataRow In ds_configurazione.Tables("funzioni_simulazione").Rows
+        For Each r As DataRow In ds_configurazione.Tables("funzioni_simulazione").DefaultView.ToTable.Rows
             ds_comandi_controesegui.Tables.Add(get_costruiscicomandi(r("funzione").ToString, ds_configurazione))
         Next
 
@@ -2586,9 +2591,10 @@ Public Class generale
             newbuttonadd = MainForm.Controls.Find("btadd_" & nomefunzione, True).FirstOrDefault
             newbuttonremove = MainForm.Controls.Find("btremove_" & nomefunzione, True).FirstOrDefault
             newtextbox_parametro = MainForm.Controls.Find("txtreg_" & nomefunzione, True).FirstOrDefault
-            MainForm.Controls.Remove(newbuttonadd)
-            MainForm.Controls.Remove(newbuttonremove)
-            MainForm.Controls.Remove(newtextbox_parametro)
+            ' attivaregolazione added them to the button's own panel.
+            bt_sender.Parent.Controls.Remove(newbuttonadd)
+            bt_sender.Parent.Controls.Remove(newbuttonremove)
+            bt_sender.Parent.Controls.Remove(newtextbox_parametro)
         End If
 
     End Sub

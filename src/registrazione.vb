@@ -84,6 +84,11 @@ Public Class registrazione
                                                    dp_comune.SelectedValue, _
                                                    tx_registrati_telefono.Text.Trim, _
                                                    tx_registrati_cellulare.Text.Trim)
+                ' A request the service refuses keeps the form open.
+                If Not ris Then
+                    MsgBox("Errore - richiesta di registrazione non accettata")
+                    Exit Sub
+                End If
                 ' The form is hidden, not closed, before the modal confirmation.
                 Me.Hide()
                 box_messaggio.lb_messaggio.Text = "Richiesta di regiostrazione inviata con successo, per completare entrare nella propria casella e-mail"
@@ -115,6 +120,9 @@ Public Class registrazione
                     isError = True
                     msgerrore = msgerrore & "Errore - Questo indirzzo email riuslta già presente nei nostri database" & Chr(13) & Chr(10)
                 End If
+            Else
+                isError = True
+                msgerrore = msgerrore & "Errore - indirizzo email non valido" & Chr(13) & Chr(10)
             End If
         End If
         If tx_registrazione_password.Text.Length = 0 Then
@@ -131,9 +139,8 @@ Public Class registrazione
             isError = True
             msgerrore = msgerrore & "Errore - Lunghezza password minima 8 caratteri" & Chr(13) & Chr(10)
         End If
-        ' Both values are trimmed before comparing, so surrounding spaces never count as a
-        ' mismatch.
-        If tx_registrazione_password.Text.ToString.Trim <> tx_registrazione_ripetipassword.Text.ToString.Trim Then
+        ' Compared as typed, as the password is sent: a space in one field only is a mismatch.
+        If tx_registrazione_password.Text.ToString <> tx_registrazione_ripetipassword.Text.ToString Then
             isError = True
             msgerrore = msgerrore & "Errore - I campi password non combaciano" & Chr(13) & Chr(10)
         End If

@@ -32,14 +32,20 @@ Namespace My
             End Set
         End Property
 
+        ' Kept and saved protected for the current user (ProtectedData), never as plain text; a
+        ' value that does not unprotect (none saved yet) reads as empty.
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property password() As String
             Get
-                Return CType(Me("password"), String)
+                Try
+                    Return Global.System.Text.Encoding.UTF8.GetString(Global.System.Security.Cryptography.ProtectedData.Unprotect(Global.System.Convert.FromBase64String(CType(Me("password"), String)), Nothing, Global.System.Security.Cryptography.DataProtectionScope.CurrentUser))
+                Catch
+                    Return ""
+                End Try
             End Get
             Set(ByVal value As String)
-                Me("password") = value
+                Me("password") = Global.System.Convert.ToBase64String(Global.System.Security.Cryptography.ProtectedData.Protect(Global.System.Text.Encoding.UTF8.GetBytes(value), Nothing, Global.System.Security.Cryptography.DataProtectionScope.CurrentUser))
             End Set
         End Property
 

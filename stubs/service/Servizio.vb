@@ -161,6 +161,8 @@ Public Class Servizio
     End Function
 
     Public Function invia_registrazione(email As String, password As String, tipo_utente As String, codice_fiscale As String, partita_iva As String, ragione_sociale As String, nome As String, cognome As String, indirizzo As String, cap As String, provincia As String, comune As String, telefono As String, cellulare As String) As Boolean Implements IService.invia_registrazione
+        ' A partita IVA that already has an account or a registration is refused.
+        If dati.Tables("utenti").Select("piva=" & Q(partita_iva)).Length + dati.Tables("registrazioni").Select("partita_iva=" & Q(partita_iva)).Length > 0 Then Return False
         dati.Tables("registrazioni").Rows.Add(email.Trim, password, tipo_utente, codice_fiscale, partita_iva, ragione_sociale, nome, cognome, indirizzo, cap, provincia, comune, telefono, cellulare)
         Salva()
         Return True

@@ -25,6 +25,8 @@ Public Class AccessoTests
                                Assert.Equal("Officina Rossi Snc", main.lb_master_nomeutente.Text)
                                Assert.Equal("ID: officina1", main.lb_master_id_utente.Text)
                                Assert.Equal("501", MySettings.Default.id_utente)
+                               ' What the settings file gets is not the password as typed.
+                               Assert.DoesNotContain("segreta123", CStr(MySettings.Default.PropertyValues("password").SerializedValue))
                            End Sub)
         ' As at the next start: the settings come back from what was saved.
         MySettings.Default.Reload()
@@ -104,13 +106,19 @@ Public Class AccessoTests
                                Assert.Contains("già presente", errori)
                                Assert.Contains("campo password obbligatorio", errori)
                                Assert.Contains("'Partita iva' obbligatorio", errori)
+                               Assert.DoesNotContain("email non valido", errori)
+                               r.tx_registrati_email.Text = "mario.rossi"
+                               Interfaccia.Messaggi.Clear()
+                               Interfaccia.Gestore(r, "bt_invia_Click")
+                               Assert.Contains("indirizzo email non valido", Interfaccia.Messaggi.Single)
 
                                Dim email = "nuova" & DateTime.Now.Ticks & "@officina.example"
                                r.tx_registrati_email.Text = email
                                r.tx_registrazione_password.Text = "password99"
                                r.tx_registrazione_ripetipassword.Text = "password99"
                                r.tx_registrati_codicefiscale.Text = "VRDGPP80A01H501U"
-                               r.tx_registrati_partitaiva.Text = "12345678901"
+                               ' The partita IVA of officina1: the service refuses the request and the form stays.
+                               r.tx_registrati_partitaiva.Text = "01234567890"
                                r.tx_registrati_ragionesociale.Text = "Officina Verdi"
                                r.tx_Registrati_nome.Text = "Giuseppe"
                                r.tx_registrati_cognome.Text = "Verdi"
@@ -120,6 +128,11 @@ Public Class AccessoTests
                                r.tx_registrati_cellulare.Text = "333 111"
                                r.ck_confermodiaverletto.Checked = True
                                r.ck_consensodatisensibil.Checked = True
+                               Interfaccia.Messaggi.Clear()
+                               Interfaccia.Gestore(r, "bt_invia_Click")
+                               Assert.Equal({"Errore - richiesta di registrazione non accettata"}, Interfaccia.Messaggi)
+                               Assert.True(r.Visible)
+                               r.tx_registrati_partitaiva.Text = Right(DateTime.Now.Ticks.ToString, 11)
                                Interfaccia.Messaggi.Clear()
                                Interfaccia.Gestore(r, "bt_invia_Click")
                                Interfaccia.Attendi()

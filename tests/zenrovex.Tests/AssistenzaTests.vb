@@ -152,13 +152,17 @@ Public Class AssistenzaTests
                                Assert.True(main.pn_seleziona_scheda.Visible)
                                Assert.Equal({7004, 7001, 7002, 7003}, Schede(main))
 
-                               ' Motore: no sheets of its own, a combo of its sub-systems, no plants.
+                               ' Motore: no sheets of its own, a combo of its sub-systems, no plants; a
+                               ' double-click on the empty list opens nothing.
                                ScegliLivello(main, 0, 1)
                                Assert.Empty(Schede(main))
                                Assert.Equal({"Iniezione", "Accensione"}, Elementi(Livelli(main)(1)))
-                               Assert.Equal({"***Tutti***"}, Elementi(main.dp_selezionascheda_impianto))
+                               Assert.False(main.dp_selezionascheda_impianto.Visible)
+                               Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
+                               Assert.True(main.pn_seleziona_scheda.Visible)
                                ScegliLivello(main, 1, 3)
                                Assert.Equal({7003}, Schede(main))
+                               Assert.True(main.dp_selezionascheda_impianto.Visible)
                                Assert.Equal({"***Tutti***", "Bosch EDC16C39"}, Elementi(main.dp_selezionascheda_impianto))
                                ' A leaf: its sheets, no further combo.
                                ScegliLivello(main, 2, 5)
@@ -228,6 +232,17 @@ Public Class AssistenzaTests
                                Assert.False(main.WebBrowser1.Visible)
                                Assert.False(main.bt_displayscheda_allegati.Visible)
                                Assert.Equal("B1234 Compressore clima non attivo", variabili.nome_scheda)
+
+                               ' 7002 is readable but not active: hidden too, with no attachments of the sheet before.
+                               Interfaccia.Gestore(main, "bt_master_indietro_Click")
+                               main.li_elencoschede.SelectedValue = 7001
+                               Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
+                               Assert.True(main.bt_displayscheda_allegati.Visible)
+                               Interfaccia.Gestore(main, "bt_master_indietro_Click")
+                               main.li_elencoschede.SelectedValue = 7002
+                               Interfaccia.Gestore(main, "li_elencoschede_DoubleClick")
+                               Assert.False(main.WebBrowser1.Visible)
+                               Assert.False(main.bt_displayscheda_allegati.Visible)
                            End Sub)
     End Sub
 
@@ -285,6 +300,8 @@ Public Class AssistenzaTests
                                Fiat_Punto_199A3000(main)
                                ScegliLivello(main, 0, 1)
                                ScegliLivello(main, 1, 3)
+                               main.dp_selezionascheda_impianto.SelectedValue = 901
+                               Interfaccia.Gestore(main, "dp_selezionascheda_impianto_SelectionChangeCommitted")
                                ' A second visit: the tree is not appended again; the chosen system is checked.
                                Interfaccia.Gestore(main, "bt_richiediscehda_Click")
                                Assert.True(main.pn_ticket.Visible)
@@ -298,11 +315,21 @@ Public Class AssistenzaTests
                                diesel.Checked = True
                                Assert.False(iniezione.Checked)
                                Assert.Equal({"***Seleziona***", "Bosch EDC16C39 Common Rail"}, Elementi(main.dp_ticket_impianto))
+                               ' Back to Iniezione: its plant chosen before the ticket is chosen again.
+                               iniezione.Checked = True
+                               Assert.Equal(901, CInt(main.dp_ticket_impianto.SelectedValue))
+                               diesel.Checked = True
                                main.dp_ticket_impianto.SelectedValue = 902
 
                                ' One attachment: over 10 MB refused, a second file refused, double-click deletes after Yes.
                                ConPercorso(grande, Sub() Interfaccia.Gestore(main, "bt_selezionaauto_sfogliafile_Click"))
                                Assert.Equal("Il file selezionato supera i 10Mb", Interfaccia.Messaggi.Last)
+                               ' A file another program holds locked can't be read: it is not attached.
+                               Using New IO.FileStream(allegato, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+                                   ConPercorso(allegato, Sub() Interfaccia.Gestore(main, "bt_selezionaauto_sfogliafile_Click"))
+                               End Using
+                               Assert.Contains("Sharing violation", Interfaccia.Messaggi.Last)
+                               Assert.Equal(0, variabili.dt_fileticket.Rows.Count)
                                ConPercorso(allegato, Sub() Interfaccia.Gestore(main, "bt_selezionaauto_sfogliafile_Click"))
                                ConPercorso(allegato, Sub() Interfaccia.Gestore(main, "bt_selezionaauto_sfogliafile_Click"))
                                Assert.Equal("è possibile allegare solo 1 file!", Interfaccia.Messaggi.Last)

@@ -84,6 +84,8 @@ Public Class DecodificaTests
         Assert.Equal("1726*2", generale.applicata_formulacombinata(risultati, "(rpm)*2", False))
         Assert.Equal("-50", generale.applicata_formulacombinata(risultati, "[POSIZIONEHEXRANGE((RAW),4;4)]", True))
         Assert.Equal("-25", generale.applicata_formulacombinata(risultati, "[POSIZIONERANGEDELPHI3((RAW),4;4,0.5)]", True))
+        risultati.Rows.Add("POS", "0226")
+        Assert.Equal("25", generale.applicata_formulacombinata(risultati, "[POSIZIONEDELPHI2012((POS),500,0.5)]", True))
     End Sub
 
     <Fact>

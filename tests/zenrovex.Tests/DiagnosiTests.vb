@@ -95,6 +95,16 @@ Public Class DiagnosiTests
                        Assert.Equal(letti + 2, Richieste("21 01"))
                        Assert.True(main.timer_background.Enabled)
                        Assert.Equal(False, main.gv_listaparametri(0, 0).Value)
+
+                       ' A parameter whose commands give no reply shows an error; the others are
+                       ' still read and the background commands start again.
+                       Dim comandi = variabili.ds_configurazione.Tables("funzioni_comandi")
+                       For Each r In comandi.Select("funzione=162") : comandi.Rows.Remove(r) : Next
+                       Pagina(main, "PARAMETRI")
+                       valori = ValoriDi(main.gv_listaparametri.DataSource)
+                       Assert.Equal("ERROR - ", valori(112))
+                       Assert.Equal("1000 bar", valori(113))
+                       Assert.True(main.timer_background.Enabled)
                    End Sub)
     End Sub
 

@@ -69,6 +69,9 @@ Public Class PagineTests
                        Interfaccia.Gestore(main, "gv_paginasimulazioni_pulsanti_CellClick", New DataGridViewCellEventArgs(3, 0))
                        Assert.Contains("30110759", Giro(main))
                        Assert.Equal("49 °C", gv.Rows(0).Cells(1).Value)
+                       ' A click on the column header toggles nothing.
+                       Interfaccia.Gestore(main, "gv_paginasimulazioni_pulsanti_CellClick", New DataGridViewCellEventArgs(0, -1))
+                       Assert.Equal(Arancio, gv.Rows(0).Cells(0).Style.BackColor)
 
                        ' Off: teal, and the ticks send the real command again.
                        Interfaccia.Gestore(main, "gv_paginasimulazioni_pulsanti_CellClick", New DataGridViewCellEventArgs(0, 0))
