@@ -85,7 +85,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub bt_login_annulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_esci_carrello.Click
+    Private Sub bt_esci_carrello_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_esci_carrello.Click
         set_panel_navigazione(tipo_panel.SELEZIONA_MAIN)
     End Sub
 

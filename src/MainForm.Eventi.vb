@@ -64,7 +64,7 @@ Partial Public Class MainForm
     End If
   End Sub
 
-  Private Sub bt_paginaselezionaauto_connessioni_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_connessioni.Click
+  Private Sub bt_selezionaauto_connessioni_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_connessioni.Click
     pn_connessioni_strumento.Visible = True
     pn_connessioni_strumento.BringToFront()
     ' Connectors are looked up by the current instrument and the selected plant id.
@@ -281,7 +281,7 @@ Partial Public Class MainForm
     End If
   End Sub
 
-  Private Sub bt_seleziona_marca_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_marca.Click
+  Private Sub bt_selezionaauto_marca_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_marca.Click
     ' Each back button sets the counter to the step before its own and hides every later step's
     ' button. It then reloads that step's list using the parent id, so the next double-click
     ' re-enters that step.
@@ -311,7 +311,7 @@ Partial Public Class MainForm
     Call datab_selezionaauto(variabili.id_selezionaauto_marca, generale.tipo_richiesta.MODELLO)
   End Sub
 
-  Private Sub bt_selezionamotorizzazione_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_motorizzazione.Click
+  Private Sub bt_selezionaauto_motorizzazione_Click(sender As Object, e As System.EventArgs) Handles bt_selezionaauto_motorizzazione.Click
     variabili.stato_selezionaauto = 2
     bt_selezionaauto_codicemotore.Visible = False
     bt_Selezionauato_sistema.Visible = False

@@ -632,7 +632,7 @@ Partial Public Class MainForm
         Call set_panel_navigazione(tipo_panel.SELEZIOANA_AUTO)
     End Sub
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles bt_main_pannelloutente.Click
+    Private Sub bt_main_pannelloutente_Click(sender As System.Object, e As System.EventArgs) Handles bt_main_pannelloutente.Click
 
         Call set_panel_navigazione(tipo_panel.SELEZIONA_PANNELLOUTENTE)
     End Sub

@@ -78,7 +78,7 @@ Partial Public Class MainForm
                 dtTemp = dv.ToTable
                 combo.DrawMode = Windows.Forms.DrawMode.Normal
                 combo.Font = New System.Drawing.Font("Arial", 10)
-                ' The "_" before the index is what comboBox_SelectedIndexChanged splits on to find
+                ' The "_" before the index is what comboBox_SelectionChangeCommitted splits on to find
                 ' the level.
                 combo.Name = "combobox_" & _comboIndex
                 ' Added to the panel before binding: Mono's ComboBox leaves a list bound before
@@ -93,7 +93,7 @@ Partial Public Class MainForm
                 combo.Location = New Point(20, 220)
                 ' SelectionChangeCommitted fires only on a user choice, not when DataSource is
                 ' assigned, so binding does not cascade.
-                AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
+                AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectionChangeCommitted
                 _comboIndex += 1
                 datab_elenco_bancadati()
             Case generale.tipo_servizio.ANOMALIE
@@ -120,7 +120,7 @@ Partial Public Class MainForm
                 combo.DropDownStyle = ComboBoxStyle.DropDown
                 combo.Visible = True
                 combo.Location = New Point(20, 220)
-                AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
+                AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectionChangeCommitted
                 _comboIndex += 1
                 datab_elenco_anomalie()
         End Select
@@ -146,7 +146,7 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub datab_elenco_bancadati()
-        ' The fifth argument, 0, is the category slot; comboBox_SelectedIndexChanged fills it with
+        ' The fifth argument, 0, is the category slot; comboBox_SelectionChangeCommitted fills it with
         ' the selected category.
         variabili.dt_elencoschede = generale.get_bancadati(variabili.id_selezionaauto_marca, variabili.id_selezionaauto_modello, variabili.id_selezionaauto_motorizzazione, variabili.id_selezionaauto_codicemotore, 0, variabili.id_Selezionaauto_sistema, variabili.id_Selezionaauto_impianto)
         If variabili.dt_elencoschede.Rows.Count = 0 Then
@@ -449,7 +449,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub comboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub comboBox_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs)
         Dim c As New ComboBox
         c = sender
 
@@ -486,7 +486,7 @@ Partial Public Class MainForm
             combo.ValueMember = "id"
             combo.Visible = True
             combo.Location = New Point(c.Location.X + c.Width + 10, 220)
-            AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectedIndexChanged
+            AddHandler combo.SelectionChangeCommitted, AddressOf comboBox_SelectionChangeCommitted
             pn_paginaselezioneschede_sistema.Controls.Add(combo)
 
         End If

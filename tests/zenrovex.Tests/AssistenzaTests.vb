@@ -56,7 +56,7 @@ Public Class AssistenzaTests
         Dim combo = Livelli(main)(livello)
         combo.SelectedValue = id
         Assert.Equal(id, CInt(combo.SelectedValue))
-        main.GetType.GetMethod("comboBox_SelectedIndexChanged", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {combo, EventArgs.Empty})
+        main.GetType.GetMethod("comboBox_SelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, New Object() {combo, EventArgs.Empty})
     End Sub
 
     Private Shared Function Elementi(combo As ComboBox) As String()
@@ -118,7 +118,7 @@ Public Class AssistenzaTests
                                Assert.False(main.bt_selezionaauto_apriticket.Visible)
                                Scegli(main, 11)
                                Assert.Equal({"1.2 8v 69cv", "1.3 Multijet 75cv"}, Voci(main))
-                               Interfaccia.Gestore(main, "bt_seleziona_marca_Click")
+                               Interfaccia.Gestore(main, "bt_selezionaauto_marca_Click")
                                Assert.Equal({"Fiat", "Renault", "Volkswagen"}, Voci(main))
                                Fiat_Punto_199A3000(main)
                                Scegli(main, 1111)

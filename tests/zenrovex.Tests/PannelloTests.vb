@@ -32,7 +32,7 @@ Public Class PannelloTests
     Public Sub Pannello_utente_mostra_le_pagine_e_cambia_la_password()
         Interfaccia.Esegui(Sub()
                                Dim main = Apri("officina2", "altrapass9", "502")
-                               Interfaccia.Gestore(main, "Button5_Click")
+                               Interfaccia.Gestore(main, "bt_main_pannelloutente_Click")
                                Assert.True(main.pn_pannelloutente.Visible)
 
                                Interfaccia.Gestore(main, "bt_pannelloutente_datianagrafici_Click")
@@ -93,7 +93,7 @@ Public Class PannelloTests
                                variabili.dt_carrello = New DataTable
                                Dim main = Apri("officina1", "segreta123", "501")
                                Interfaccia.Gestore(main, "bt_main_prodotti_Click")
-                               Interfaccia.Gestore(main, "bt_login_annulla_Click")
+                               Interfaccia.Gestore(main, "bt_esci_carrello_Click")
                                Interfaccia.Gestore(main, "bt_main_prodotti_Click")
                                Assert.True(main.pn_carrello_listaprodotti.Visible)
 
@@ -121,7 +121,7 @@ Public Class PannelloTests
                                Assert.Equal({"2", "1"}, Colonna(carrello, 2))
                                Assert.Equal(Format(51.0, "C2"), main.lb_carrello_totale_valore.Text)
 
-                               Interfaccia.Gestore(main, "bt_login_annulla_Click")
+                               Interfaccia.Gestore(main, "bt_esci_carrello_Click")
                                Assert.True(main.pn_main.Visible)
                            End Sub)
     End Sub

@@ -161,7 +161,7 @@ Public Class StrumentiTests
                        ' Connectors of instrument 1 and plant 901, each with its description page.
                        ' .NET Framework refuses a DataSource on a sorted ComboBox (Mono takes it unsorted).
                        Assert.False(main.dp_connettori.Sorted)
-                       Interfaccia.Gestore(main, "bt_paginaselezionaauto_connessioni_Click")
+                       Interfaccia.Gestore(main, "bt_selezionaauto_connessioni_Click")
                        Assert.True(main.pn_connessioni_strumento.Visible)
                        Assert.Equal({"Presa OBD", "Connettore centralina"}, main.dp_connettori.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("nome"))))
                        Assert.Equal(1, main.dp_connettori.SelectedValue)
