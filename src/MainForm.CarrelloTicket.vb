@@ -187,28 +187,28 @@ Partial Public Class MainForm
     Public Function controlla_campi_ticket(ByVal visualizza_errori As Boolean) As Boolean
         controlla_campi_ticket = False
 
-        Dim errraw As String = ""
+        Dim messaggio_errori As String = ""
 
         If tx_pannelloticket_datiimmatricolazione.Text.Length <> 10 Then
             controlla_campi_ticket = True
-            errraw = errraw & "Errore - campo 'Data Immatricolazione' obbligatorio" & vbNewLine
+            messaggio_errori = messaggio_errori & "Errore - campo 'Data Immatricolazione' obbligatorio" & vbNewLine
         End If
 
         If Not tx_pannelloticket_telaio.Text.Length = 17 Then
             controlla_campi_ticket = True
-            errraw = errraw & "Errore - campo 'Telaio' obbligatorio (17 caratteri)" & vbNewLine
+            messaggio_errori = messaggio_errori & "Errore - campo 'Telaio' obbligatorio (17 caratteri)" & vbNewLine
         End If
 
         If Not tx_pannelloticket_descrizioneprobelma.Text.Length >= 20 Then
             controlla_campi_ticket = True
-            errraw = errraw & "Errore - campo 'Descrizione problema' obbligatorio (min 20 caratteri)" & vbNewLine
+            messaggio_errori = messaggio_errori & "Errore - campo 'Descrizione problema' obbligatorio (min 20 caratteri)" & vbNewLine
         End If
 
         ' With visualizza_errori set and errors found, only the message box appears and the button
         ' colour is left as it was. Otherwise the button turns green when all checks pass, red
         ' when any fails.
         If controlla_campi_ticket And visualizza_errori Then
-            MsgBox(errraw, vbOKOnly)
+            MsgBox(messaggio_errori, vbOKOnly)
         Else
             If Not controlla_campi_ticket Then
                 bt_master_ok.BackColor = Color.Green
@@ -228,49 +228,49 @@ Partial Public Class MainForm
             ' The argument 1 converts to True, so any errors are shown to the user here.
             If Not controlla_campi_ticket(1) Then
 
-                Dim tmp_scannerrrori As String = ""
+                Dim tabella_errori As String = ""
                 Dim dummy As New TextBox
-                tmp_scannerrrori = "<br>"
-                tmp_scannerrrori = tmp_scannerrrori & "<table>"
+                tabella_errori = "<br>"
+                tabella_errori = tabella_errori & "<table>"
 
-                tmp_scannerrrori = tmp_scannerrrori & "<tr>"
-                tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                tmp_scannerrrori = tmp_scannerrrori & "<strong>Codice Errore</strong>"
-                tmp_scannerrrori = tmp_scannerrrori & "</td>"
+                tabella_errori = tabella_errori & "<tr>"
+                tabella_errori = tabella_errori & "<td>"
+                tabella_errori = tabella_errori & "<strong>Codice Errore</strong>"
+                tabella_errori = tabella_errori & "</td>"
 
-                tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                tmp_scannerrrori = tmp_scannerrrori & "<strong>Centralina</strong>"
-                tmp_scannerrrori = tmp_scannerrrori & "</td>"
+                tabella_errori = tabella_errori & "<td>"
+                tabella_errori = tabella_errori & "<strong>Centralina</strong>"
+                tabella_errori = tabella_errori & "</td>"
 
-                tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                tmp_scannerrrori = tmp_scannerrrori & "<strong>Descrizione</strong>"
-                tmp_scannerrrori = tmp_scannerrrori & "</td>"
-                tmp_scannerrrori = tmp_scannerrrori & "</tr>"
+                tabella_errori = tabella_errori & "<td>"
+                tabella_errori = tabella_errori & "<strong>Descrizione</strong>"
+                tabella_errori = tabella_errori & "</td>"
+                tabella_errori = tabella_errori & "</tr>"
 
                 ' With no fault rows, the table holds only the header row. Cell values are
                 ' appended as they are. Column names as the designer spells them: Mono's lookup by
                 ' name is case-sensitive.
                 For i = 0 To (gv_pannelloticket_errori.RowCount - 1)
-                    tmp_scannerrrori = tmp_scannerrrori & "<tr>"
+                    tabella_errori = tabella_errori & "<tr>"
 
-                    tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("codice_errore", i).Value
-                    tmp_scannerrrori = tmp_scannerrrori & "</td>"
+                    tabella_errori = tabella_errori & "<td>"
+                    tabella_errori = tabella_errori & gv_pannelloticket_errori.Item("codice_errore", i).Value
+                    tabella_errori = tabella_errori & "</td>"
 
-                    tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("Centralina", i).Value
-                    tmp_scannerrrori = tmp_scannerrrori & "</td>"
+                    tabella_errori = tabella_errori & "<td>"
+                    tabella_errori = tabella_errori & gv_pannelloticket_errori.Item("Centralina", i).Value
+                    tabella_errori = tabella_errori & "</td>"
 
-                    tmp_scannerrrori = tmp_scannerrrori & "<td>"
-                    tmp_scannerrrori = tmp_scannerrrori & gv_pannelloticket_errori.Item("Descrizione", i).Value
-                    tmp_scannerrrori = tmp_scannerrrori & "</td>"
+                    tabella_errori = tabella_errori & "<td>"
+                    tabella_errori = tabella_errori & gv_pannelloticket_errori.Item("Descrizione", i).Value
+                    tabella_errori = tabella_errori & "</td>"
 
-                    tmp_scannerrrori = tmp_scannerrrori & "</tr>"
+                    tabella_errori = tabella_errori & "</tr>"
                 Next
 
 
-                tmp_scannerrrori = tmp_scannerrrori & "</table>"
-                tmp_scannerrrori = tmp_scannerrrori & "<br><br>"
+                tabella_errori = tabella_errori & "</table>"
+                tabella_errori = tabella_errori & "<br><br>"
 
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
 
@@ -290,7 +290,7 @@ Partial Public Class MainForm
                             If(dt_fileticket.Rows.Count = 1, dt_fileticket.Rows(0)("nomefile"), Nothing), _
                             If(dt_fileticket.Rows.Count = 1, Convertfile(dt_fileticket.Rows(0)("path_orig")), Nothing), _
                             "", _
-                            tx_pannelloticket_descrizioneprobelma.Text.ToString & tmp_scannerrrori, _
+                            tx_pannelloticket_descrizioneprobelma.Text.ToString & tabella_errori, _
                             My.Settings.id_utente.ToString, _
                             tx_pannelloticket_targa.Text.Trim, _
                             TextBox3.Text.Trim, _

@@ -26,8 +26,8 @@ Partial Public Class MainForm
     End If
     ' Columns 2 and 3 step the byte value in the repeating-values table. The value belongs to the
     ' function that rel_funzione_funzionebase maps to this base function.
-    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
-    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
   End Sub
 
   Private Sub bt_assistenza_anomalie_Click(sender As Object, e As System.EventArgs) Handles bt_assistenza_anomalie.Click
@@ -387,8 +387,8 @@ Partial Public Class MainForm
       End If
       Call generale.esegui_funzione_buttononoff(CStr(drv(0)))
     End If
-    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
-    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
   End Sub
 
   ''' <summary>
@@ -418,8 +418,8 @@ Partial Public Class MainForm
       End If
       Call generale.esegui_funzione_buttononoff(CStr(drv(0)))
     End If
-    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
-    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzioenbase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 2 Then Call generale.simulazione_addvalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
+    If e.ColumnIndex = 3 Then Call generale.simulazione_removevalorebyte(variabili.dt_ripetitivi, CStr(generale.get_funzionefromfunzionebase(CStr(drv(0)), variabili.ds_configurazione.Tables("rel_funzione_funzionebase"))))
   End Sub
 
   Private Sub gv_paginaattuatori_pulsanti_SelectionChanged(sender As Object, e As System.EventArgs) Handles gv_paginaattuatori_pulsanti.SelectionChanged

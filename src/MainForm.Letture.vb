@@ -63,10 +63,10 @@ Partial Public Class MainForm
 
 
         ' Reset drops both rows and columns, so Merge takes the schema of whatever
-        ' get_comandiripetivi returns.
+        ' get_comandiripetitivi returns.
         dt_ripetitivi.Reset()
 
-        dt_ripetitivi.Merge(get_comandiripetivi(ds_comandi))
+        dt_ripetitivi.Merge(get_comandiripetitivi(ds_comandi))
 
         ' Polling and background commands are exclusive. If anything is to be polled, the
         ' background timer stays off (it was stopped at the top); otherwise it is restarted.
@@ -169,7 +169,7 @@ Partial Public Class MainForm
         Dim dt_questecomponenti As New DataTable
         Dim dt_tipofunzione As New DataTable
         Dim dt_ris_attuatori As New DataTable
-        Dim text_box_tds_1 As New TextBox
+        Dim text_box_vales As New TextBox
         Dim ds_comandi_vales As New DataSet
         Dim dt_last_risposta As New DataTable
 
@@ -193,33 +193,33 @@ Partial Public Class MainForm
                 ' Controls.Find searches the whole form recursively by control name, which here is
                 ' the base function id. If no control is found, the command is still kept in
                 ' ds_comandi_vales for polling but is not sent now.
-                text_box_tds_1 = Controls.Find(get_funzioneTofunzionebase(datarow_riga("funzione"), ds_configurazione.Tables("rel_funzione_funzionebase")), True).FirstOrDefault
+                text_box_vales = Controls.Find(get_funzioneTofunzionebase(datarow_riga("funzione"), ds_configurazione.Tables("rel_funzione_funzionebase")), True).FirstOrDefault
 
             Catch ex As Exception
 
 
-                text_box_tds_1 = Nothing
+                text_box_vales = Nothing
 
             End Try
 
-            If IsNothing(text_box_tds_1) Then
+            If IsNothing(text_box_vales) Then
 
             Else
                 Try
 
-                    text_box_tds_1.Text = datarow_riga("funzione")
+                    text_box_vales.Text = datarow_riga("funzione")
 
 
                     dt_last_risposta = invia_comandi(SerialPort1, ds_comandi_vales.Tables(ds_comandi_vales.Tables.Count - 1))
                     ' Only the last response row of this command table is cleaned and passed to
                     ' the rules.
                     dr_current = dt_last_risposta.AsEnumerable.Last
-                    text_box_tds_1.Text = pulisci_stringa_risposta(dr_current("comando_id"), datarow_riga("funzione"), ds_configurazione.Tables("funzioni_comandi_bonifica"), dr_current("risposta").ToString)
-                    text_box_tds_1.Text = applica_regole(text_box_tds_1.Text, ds_configurazione, datarow_riga("funzione"), dr_current("comando_id"), dr_current("risposta").ToString, ds_comandi_vales, Nothing, dt_last_risposta, dt_last_risposta)
+                    text_box_vales.Text = pulisci_stringa_risposta(dr_current("comando_id"), datarow_riga("funzione"), ds_configurazione.Tables("funzioni_comandi_bonifica"), dr_current("risposta").ToString)
+                    text_box_vales.Text = applica_regole(text_box_vales.Text, ds_configurazione, datarow_riga("funzione"), dr_current("comando_id"), dr_current("risposta").ToString, ds_comandi_vales, Nothing, dt_last_risposta, dt_last_risposta)
 
                 Catch ex As Exception
 
-                    text_box_tds_1.Text = ex.Message.ToString
+                    text_box_vales.Text = ex.Message.ToString
 
                 End Try
 
@@ -229,7 +229,7 @@ Partial Public Class MainForm
 
         Next
 
-        dt_ripetitivi = get_comandiripetivivales(ds_comandi_vales)
+        dt_ripetitivi = get_comandiripetitivivales(ds_comandi_vales)
 
         If dt_ripetitivi.Rows.Count > 0 Then
 
@@ -251,7 +251,7 @@ Partial Public Class MainForm
     End Sub
     Public Sub datab_selezionaauto(ByVal id As Integer, ByVal tipo As tipo_richiesta)
 
-        Dim dt_varylist_2 As New DataTable
+        Dim dt_elencoauto As New DataTable
         Dim myCheckBox As New CheckBox
         Dim dt_veicolirecenti As New DataTable
 
@@ -268,18 +268,18 @@ Partial Public Class MainForm
 
                 If variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI Then
 
-                    dt_varylist_2 = get_marche_funzioni(id, id_strumento)
+                    dt_elencoauto = get_marche_funzioni(id, id_strumento)
 
 
                 Else
 
 
-                    dt_varylist_2 = get_marche(id)
+                    dt_elencoauto = get_marche(id)
                 End If
 
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
-                listview_elencoauto.DataSource = dt_varylist_2
+                listview_elencoauto.DataSource = dt_elencoauto
 
 
             Case tipo_richiesta.MODELLO
@@ -287,32 +287,32 @@ Partial Public Class MainForm
 
                 If variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI Then
 
-                    dt_varylist_2 = get_modelli_funzioni(id, id_strumento)
+                    dt_elencoauto = get_modelli_funzioni(id, id_strumento)
 
 
                 Else
 
-                    dt_varylist_2 = get_modelli(id)
+                    dt_elencoauto = get_modelli(id)
                 End If
 
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
-                listview_elencoauto.DataSource = dt_varylist_2
+                listview_elencoauto.DataSource = dt_elencoauto
             Case tipo_richiesta.MOTORIZZAZIONE
 
                 If variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI Then
 
-                    dt_varylist_2 = get_motorizzazioni_funzioni(id, id_strumento)
+                    dt_elencoauto = get_motorizzazioni_funzioni(id, id_strumento)
 
 
                 Else
 
-                    dt_varylist_2 = get_motorizzazioni(id)
+                    dt_elencoauto = get_motorizzazioni(id)
                 End If
 
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
-                listview_elencoauto.DataSource = dt_varylist_2
+                listview_elencoauto.DataSource = dt_elencoauto
             Case tipo_richiesta.CODICE_MOTORE
 
 
@@ -320,35 +320,35 @@ Partial Public Class MainForm
 
                     ' Engine codes depend on the stored make and model ids as well as on the id
                     ' passed in.
-                    dt_varylist_2 = get_codicemotore_funzioni(id_selezionaauto_marca, id_selezionaauto_modello, id, id_strumento)
+                    dt_elencoauto = get_codicemotore_funzioni(id_selezionaauto_marca, id_selezionaauto_modello, id, id_strumento)
 
 
                 Else
 
-                    dt_varylist_2 = get_codicemotore(id_selezionaauto_marca, id_selezionaauto_modello, id)
+                    dt_elencoauto = get_codicemotore(id_selezionaauto_marca, id_selezionaauto_modello, id)
                 End If
 
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
-                listview_elencoauto.DataSource = dt_varylist_2
+                listview_elencoauto.DataSource = dt_elencoauto
             Case tipo_richiesta.SISTEMA
 
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
 
                 If variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI Then
-                    dt_varylist_2 = get_sistema_codicemotore_funzioni(id_selezionaauto_codicemotore, id_strumento)
+                    dt_elencoauto = get_sistema_codicemotore_funzioni(id_selezionaauto_codicemotore, id_strumento)
 
-                    listview_elencoauto.DataSource = dt_varylist_2
+                    listview_elencoauto.DataSource = dt_elencoauto
 
                 ElseIf variabili.tipo_servizio = generale.tipo_servizio.ANOMALIE Then
 
-                    dt_varylist_2 = get_sistema()
+                    dt_elencoauto = get_sistema()
                     ' In the ANOMALIE service only top-level systems (padre=0) are listed. Any
                     ' service other than STRUMENTI and ANOMALIE leaves the list bound to its
                     ' previous data.
-                    dt_varylist_2.DefaultView.RowFilter = "padre=0"
-                    listview_elencoauto.DataSource = dt_varylist_2.DefaultView.ToTable
+                    dt_elencoauto.DefaultView.RowFilter = "padre=0"
+                    listview_elencoauto.DataSource = dt_elencoauto.DefaultView.ToTable
 
                 End If
             Case tipo_richiesta.IMPIANTO
@@ -356,14 +356,14 @@ Partial Public Class MainForm
 
                 If variabili.tipo_servizio = generale.tipo_servizio.STRUMENTI Then
 
-                    dt_varylist_2 = get_impianto_codicemotoresistema_funzioni(id_selezionaauto_codicemotore, id_Selezionaauto_sistema)
+                    dt_elencoauto = get_impianto_codicemotoresistema_funzioni(id_selezionaauto_codicemotore, id_Selezionaauto_sistema)
 
                 Else
 
-                    dt_varylist_2 = get_impianto(id_Selezionaauto_sistema)
+                    dt_elencoauto = get_impianto(id_Selezionaauto_sistema)
 
                 End If
-                listview_elencoauto.DataSource = dt_varylist_2
+                listview_elencoauto.DataSource = dt_elencoauto
                 listview_elencoauto.ValueMember = "id"
                 listview_elencoauto.DisplayMember = "nome"
 
@@ -401,7 +401,7 @@ Partial Public Class MainForm
 
     Private Sub timer_background_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_background.Tick
 
-        Dim backgound_risposta As String = ""
+        Dim background_risposta As String = ""
 
         For Each dr_row As DataRow In dt_comandibackground.Rows
             If SerialPort1.IsOpen Then
@@ -410,8 +410,8 @@ Partial Public Class MainForm
             SerialPort1.Open()
             ' The port is closed and reopened for every background command and is left closed
             ' after the tick. Replace strips the echoed command text from the reply.
-            backgound_risposta = sendObdRequest(dr_row("comando").ToString(), SerialPort1, False, dr_row("timeout").ToString, dr_row("timeout_char").ToString()).ToString.Replace(dr_row("comando").ToString, "")
-            generale.Scrivi_log(Current_log, vbTab & dr_row("comando") & vbTab & backgound_risposta, "BACKGROUND")
+            background_risposta = sendObdRequest(dr_row("comando").ToString(), SerialPort1, False, dr_row("timeout").ToString, dr_row("timeout_char").ToString()).ToString.Replace(dr_row("comando").ToString, "")
+            generale.Scrivi_log(Current_log, vbTab & dr_row("comando") & vbTab & background_risposta, "BACKGROUND")
             SerialPort1.Close()
 
         Next

@@ -155,7 +155,7 @@ Partial Public Class MainForm
             pn.Visible = False
         Next
         'Fine spegni tutti i controls
-        Call disabilia_timers_Strumento()
+        Call disabilita_timers_Strumento()
         Call attiva_loading()
         ' This must be set before the Select. The loaders called below, and the back button, read
         ' panel_current.
@@ -290,7 +290,7 @@ Partial Public Class MainForm
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_INFOECU
 
                 Call generale.Cancella_dt_ripetitivi()
-                Call caricarconfigurazione_infoecu()
+                Call caricaconfigurazione_infoecu()
 
             Case tipo_pagina.PAGINA_PARAMETRI
                 pn_pagine_parametri.Visible = True
@@ -299,29 +299,29 @@ Partial Public Class MainForm
                 ' simulation page reloads the ECU info configuration before the target page loads
                 ' its own. Moving this check below the assignment would skip that reload.
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_PARAMETRI
                 ' The repeated data tables are cleared before each page loader runs. The
                 ' calibration page only clears them and loads nothing.
                 Call generale.Cancella_dt_ripetitivi()
-                Call caricarconfigurazione_parametri()
+                Call caricaconfigurazione_parametri()
 
             Case tipo_pagina.PAGINA_ERRORI
                 pn_pagine_errori.Visible = True
 
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_ERRORI
                 Call generale.Cancella_dt_ripetitivi()
-                Call caricarconfigurazione_errori()
+                Call caricaconfigurazione_errori()
 
             Case tipo_pagina.PAGINA_TARATURE
                 pn_pagine_tarature.Visible = True
 
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_TARATURE
                 Call generale.Cancella_dt_ripetitivi()
@@ -340,7 +340,7 @@ Partial Public Class MainForm
             Case tipo_pagina.PAGINA_VALES
                 pn_pagine_vales.Visible = True
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_VALES
                 Call generale.Cancella_dt_ripetitivi()
@@ -349,7 +349,7 @@ Partial Public Class MainForm
             Case tipo_pagina.PAGINA_CONFIGURAZIONI
                 pn_pagine_configurazioni.Visible = True
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_CONFIGURAZIONI
                 Call generale.Cancella_dt_ripetitivi()
@@ -358,7 +358,7 @@ Partial Public Class MainForm
             Case tipo_pagina.PAGINA_ATTUATORI
                 pn_pagine_attuatori.Visible = True
                 If variabili.pagina_current = generale.tipo_pagina.PAGINA_SIMULA Then
-                    Call caricarconfigurazione_infoecu()
+                    Call caricaconfigurazione_infoecu()
                 End If
                 variabili.pagina_current = generale.tipo_pagina.PAGINA_ATTUATORI
                 Call generale.Cancella_dt_ripetitivi()
@@ -486,9 +486,9 @@ Partial Public Class MainForm
     Private Sub listview_elencoauto_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles listview_elencoauto.DrawItem
         ' An empty list is drawn with index -1: there is no item to draw.
         If e.Index < 0 Then Exit Sub
-        Dim cc2 As New Color
-        cc2 = Nothing
-        cc2 = Color.FromArgb(159, 202, 197)
+        Dim colore_selezione As New Color
+        colore_selezione = Nothing
+        colore_selezione = Color.FromArgb(159, 202, 197)
         ' Rows alternate by index: even rows light grey, odd rows white.
         If e.Index Mod 2 = 0 Then
             e.Graphics.FillRectangle(Brushes.LightGray, e.Bounds)
@@ -511,7 +511,7 @@ Partial Public Class MainForm
 
         ' Controlla se la voce corrente è selezionata'
         If listview_elencoauto.SelectedIndex = e.Index Then
-            Dim colore_rectangle = New System.Drawing.SolidBrush(cc2)
+            Dim colore_rectangle = New System.Drawing.SolidBrush(colore_selezione)
             ' Disegna un rettangolo ad occupare l'intera voce
             e.Graphics.FillRectangle(colore_rectangle, e.Bounds)
             colore_rectangle.Dispose()
@@ -548,7 +548,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub bt_infoecuo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub bt_infoecu_Click(sender As System.Object, e As System.EventArgs)
         Call set_pagine_Strumento(tipo_pagina.PAGINA_INFOECU)
     End Sub
 

@@ -55,14 +55,14 @@ Partial Public Class MainForm
         Dim nomePulsante As String = ""
         newButton = sender
         nomePulsante = newButton.Name.Replace("bt_", "")
-        Dim adress As String() = Split(nomePulsante, "_")
+        Dim parti_nome As String() = Split(nomePulsante, "_")
 
         ' id_pagina is set before the page switch, because caricaconfigurazione_configurazioni
         ' filters on it.
-        id_pagina = adress(1)
+        id_pagina = parti_nome(1)
         ' The name is compared in upper case, so the configured page name's case does not matter.
         ' A name not listed here still sets id_pagina but switches no page.
-        Select Case adress(0).ToString.ToUpper
+        Select Case parti_nome(0).ToString.ToUpper
             Case "IDENTIFICAZIONE"
                 set_pagine_Strumento(tipo_pagina.PAGINA_INFOECU)
                 newButton.BackColor = Color.FromArgb(255, 197, 99)
@@ -91,7 +91,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Sub caricarconfigurazione_infoecu()
+    Sub caricaconfigurazione_infoecu()
         Dim comando As String
         ' The background timer is stopped before any command goes out on SerialPort1. Each page
         ' loader restarts it, or the parameter timer, only after its own commands have been sent.
@@ -154,7 +154,7 @@ Partial Public Class MainForm
         dt_ripetitivi.Reset()
 
         'cerca le funzioni che possono essere ripetitive
-        dt_ripetitivi = get_comandiripetivi(ds_comandi)
+        dt_ripetitivi = get_comandiripetitivi(ds_comandi)
 
         ' With repeating commands, the parameter timer polls at the largest timeout among them.
         ' Otherwise the background task runs. Invoke runs the timer setup on the UI thread.
@@ -177,14 +177,14 @@ Partial Public Class MainForm
         poweron = True
     End Sub
 
-    Sub caricarconfigurazione_parametri()
+    Sub caricaconfigurazione_parametri()
 
 
         disattiva_background(timer_background, Nothing)
         funzioniattive.Clear()
         Dim funzioniattive_pagini As New ArrayList
         Dim dsmisto As New DataSet
-        Dim pippo As String = ""
+        Dim valore_parametro As String = ""
 
         ' This copies the reference, not the data: dsmisto and ds_configurazione are the same
         ' DataSet.
@@ -192,7 +192,7 @@ Partial Public Class MainForm
 
         Dim dtformComandi As New DataTable
         Dim dtforminstring As New DataTable
-        Dim dssimula As New DataSet
+        Dim dsparametri As New DataSet
         Dim dtrisposta As New DataTable
 
         ds_configurazione.Tables("funzioni_base").DefaultView.RowFilter = "nomepagina='Parametri'"
@@ -212,32 +212,32 @@ Partial Public Class MainForm
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "Parametri=1"
         For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
             'copia la funzione dalla tabella delle configurazioni al datatable temporaneo
-            dssimula.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
-            dt_rispostaform = invia_comandi(SerialPort1, dssimula.Tables(dssimula.Tables.Count - 1))
+            dsparametri.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+            dt_rispostaform = invia_comandi(SerialPort1, dsparametri.Tables(dsparametri.Tables.Count - 1))
         Next
         ' A failing command or an empty reply shows an error for its parameter only; the others
         ' are still read and the background timer is restarted.
         For Each rigafunzione As DataRow In dsmisto.Tables("funzioni_parametri").Rows
 
             Try
-                dssimula.Tables.Add(get_costruiscicomandi(rigafunzione("funzione"), dsmisto))
-                pippo = rigafunzione("funzione")
-                dtrisposta = invia_comandi(SerialPort1, dssimula.Tables(dssimula.Tables.Count - 1))
+                dsparametri.Tables.Add(get_costruiscicomandi(rigafunzione("funzione"), dsmisto))
+                valore_parametro = rigafunzione("funzione")
+                dtrisposta = invia_comandi(SerialPort1, dsparametri.Tables(dsparametri.Tables.Count - 1))
                 Dim drrisposta As DataRow = dtrisposta.AsEnumerable.Last
 
-                pippo = pulisci_stringa_risposta(drrisposta("comando_id"), rigafunzione("funzione"), dsmisto.Tables("funzioni_comandi_bonifica"), drrisposta("risposta").ToString)
-                pippo = applica_regole(pippo, ds_configurazione, rigafunzione("funzione"), drrisposta("comando_id"), drrisposta("risposta").ToString, dssimula, Nothing, dtrisposta, dt_rispostaform)
+                valore_parametro = pulisci_stringa_risposta(drrisposta("comando_id"), rigafunzione("funzione"), dsmisto.Tables("funzioni_comandi_bonifica"), drrisposta("risposta").ToString)
+                valore_parametro = applica_regole(valore_parametro, ds_configurazione, rigafunzione("funzione"), drrisposta("comando_id"), drrisposta("risposta").ToString, dsparametri, Nothing, dtrisposta, dt_rispostaform)
             Catch ex As Exception
-                pippo = "ERROR - "
+                valore_parametro = "ERROR - "
             End Try
             'trova il valore corrispondenfte nella rispostae lo pianta nella riga corrispondente alla funzione.
-            dt_funzione_incorso.Rows.Find(get_funzioneTofunzionebase(rigafunzione("funzione"), dsmisto.Tables("rel_funzione_funzionebase")))("valore") = pippo
+            dt_funzione_incorso.Rows.Find(get_funzioneTofunzionebase(rigafunzione("funzione"), dsmisto.Tables("rel_funzione_funzionebase")))("valore") = valore_parametro
         Next
 
         attiva_background(timeout_background, timer_background, Nothing)
 
     End Sub
-    Sub caricarconfigurazione_errori()
+    Sub caricaconfigurazione_errori()
 
         disattiva_background(timer_background, Nothing)
 
@@ -336,7 +336,7 @@ Partial Public Class MainForm
 
         Next
         'avvia il timer  se metteva la funzione in automatico
-        dt_ripetitivi.Merge(get_comandiripetivi(ds_comandi))
+        dt_ripetitivi.Merge(get_comandiripetitivi(ds_comandi))
 
         If dt_ripetitivi.Rows.Count > 0 Then
             ' The timer is started with whatever Interval was last set, and without Invoke, unlike
@@ -391,7 +391,7 @@ Partial Public Class MainForm
         Next
         'avvia il timer  se metteva la funzione in automatico
         dt_ripetitivi.Reset()
-        dt_ripetitivi.Merge(get_comandiripetivi(ds_comandi))
+        dt_ripetitivi.Merge(get_comandiripetitivi(ds_comandi))
 
         If dt_ripetitivi.Rows.Count > 0 Then
             timer_letturaparametri.Start()

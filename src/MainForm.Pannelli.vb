@@ -278,8 +278,8 @@ Partial Public Class MainForm
             ' Unchecking a relative raises AfterCheck again, but with Checked False, so the
             ' handler returns at once and does not loop. The result is that a checked node never
             ' has a checked ancestor or descendant.
-            DiselectParentNodes(e.Node.Parent)
-            DiselectChildNodes(e.Node.Nodes)
+            DeselectParentNodes(e.Node.Parent)
+            DeselectChildNodes(e.Node.Nodes)
             variabili.id_categoria_ticket = e.Node.Name
             variabili.nome_categoria_ticket = e.Node.Text
             Dim dt_impianto As New DataTable
@@ -302,7 +302,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub DiselectParentNodes(ByVal parent As TreeNode)
+    Private Sub DeselectParentNodes(ByVal parent As TreeNode)
         ' A root node has no Parent, so passing it does nothing.
         While (Not (parent) Is Nothing)
             If (parent.Checked) = True Then
@@ -311,12 +311,12 @@ Partial Public Class MainForm
             parent = parent.Parent
         End While
     End Sub
-    Private Sub DiselectChildNodes(ByVal childes As TreeNodeCollection)
-        For Each tn As TreeNode In childes
+    Private Sub DeselectChildNodes(ByVal childNodes As TreeNodeCollection)
+        For Each tn As TreeNode In childNodes
             If ((tn.Checked)) Then
                 tn.Checked = False
             End If
-            DiselectChildNodes(tn.Nodes)
+            DeselectChildNodes(tn.Nodes)
         Next
     End Sub
 

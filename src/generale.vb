@@ -22,7 +22,7 @@ Public Class generale
     ''' The timers are stopped before the table is cleared and the port closed, so no tick after
     ''' this call uses either.
     ''' </summary>
-    Public Shared Sub disabilia_timers_Strumento()
+    Public Shared Sub disabilita_timers_Strumento()
         MainForm.timer_background.Stop()
         MainForm.timer_letturaparametri.Stop()
         dt_ripetitivi.Rows.Clear()
@@ -66,14 +66,14 @@ Public Class generale
             Next
         End If
     End Sub
-    Public Shared Function check_funzioniripetiva(id_funzione As String, dt_ripetitivi As DataTable) As Boolean
-        Dim esita As Boolean = False
-        For Each row_ripetiva As DataRow In dt_ripetitivi.Rows
-            If row_ripetiva("funzione") = id_funzione Then
-                esita = True
+    Public Shared Function check_funzioniripetitiva(id_funzione As String, dt_ripetitivi As DataTable) As Boolean
+        Dim esito As Boolean = False
+        For Each row_ripetitiva As DataRow In dt_ripetitivi.Rows
+            If row_ripetitiva("funzione") = id_funzione Then
+                esito = True
             End If
         Next
-        Return esita
+        Return esito
     End Function
     ''' <summary>
     ''' Takes the timeout of the last row holding the largest value. An empty table makes
@@ -120,7 +120,7 @@ Public Class generale
         ws.Close()
         Return ds
     End Function
-    Public Shared Function get_soluzioneanoamalia(id_anomalia As String) As DataSet
+    Public Shared Function get_soluzioneanomalia(id_anomalia As String) As DataSet
         Dim ws As New ServiceReference1.ServiceClient
         Dim ds As New DataSet
         ds = ws.Getsoluzioneanomalia(id_anomalia, My.Settings.user_id.ToString, My.Settings.password.ToString)
@@ -147,9 +147,9 @@ Public Class generale
         Return esiste
     End Function
     ''' <summary>
-    ''' Same as get_comandiripetivi except for the key columns set below.
+    ''' Same as get_comandiripetitivi except for the key columns set below.
     ''' </summary>
-    Public Shared Function get_comandiripetivi_simulazione(ds_comandi As DataSet) As DataTable
+    Public Shared Function get_comandiripetitivi_simulazione(ds_comandi As DataSet) As DataTable
         Dim dt_risposta As New DataTable
         Dim coppia_primaryKey(1) As DataColumn
         Dim dt_comandi As New DataView
@@ -212,7 +212,7 @@ Public Class generale
     ''' keyed on (comando_id, funzione). simulazione_addvalorebyte finds rows through that key, and
     ''' Merge into dt_ripetitivi overwrites rows with the same key.
     ''' </summary>
-    Public Shared Function get_comandiripetivi(ds_comandi As DataSet) As DataTable
+    Public Shared Function get_comandiripetitivi(ds_comandi As DataSet) As DataTable
         Dim dt_risposta As New DataTable
         Dim coppia_primaryKey(2) As DataColumn
         Dim dt_comandi As New DataView
@@ -276,7 +276,7 @@ Public Class generale
     ''' Variant for the Vales page: it has no priority sort and no simulation swap, is keyed only on
     ''' the generated id, and carries posizione and coppia. Rows are left in Added state.
     ''' </summary>
-    Public Shared Function get_comandiripetivivales(ds_comandi As DataSet) As DataTable
+    Public Shared Function get_comandiripetitivivales(ds_comandi As DataSet) As DataTable
         Dim dt_risposta As New DataTable
         Dim coppia_primaryKey(1) As DataColumn
         Dim dt_comandi As New DataView
@@ -392,7 +392,7 @@ Public Class generale
     ''' </summary>
     Public Shared Function get_costruiscicomandi(id_funzione As String, ds As DataSet) As DataTable
         Dim dt_comandi As New DataTable
-        Dim dv_funzioniapprdondite As DataView
+        Dim dv_funzioniapprofondite As DataView
         Dim indice_funzione As Integer = 0
         '*************************************************************
         ' prima di tutto copio la struttura in un nuovo datatable
@@ -424,12 +424,12 @@ Public Class generale
         ds.Tables("rel_funzione_correlate").DefaultView.Sort = " ordine asc"
         ' This is the live DefaultView, not a copy. Both loops read it through ToTable, so nothing
         ' may change its filter or sort between them.
-        dv_funzioniapprdondite = ds.Tables("rel_funzione_correlate").DefaultView
+        dv_funzioniapprofondite = ds.Tables("rel_funzione_correlate").DefaultView
         '--------------------------------------------------------------------------------------------
         '-QUESTO LOOP CONTROLLA TUTTE LE FUNZIONI CORRELATE ALLA FUNZIONE PRINCIPALE--------------'
         'questo loop serve per inserire indiffintamente i comandi :)
         '--------------------------------------------------------------------------------------------
-        For Each row_correlate As DataRow In dv_funzioniapprdondite.ToTable.Rows
+        For Each row_correlate As DataRow In dv_funzioniapprofondite.ToTable.Rows
             'controllo se la funzioene è quando 0 o quando 1 avere un comando di timeout
             If row_correlate("quando") = 0 Then
                 ' Only quando=0 relations are merged in this pass, but quando=1 relations still
@@ -500,7 +500,7 @@ Public Class generale
         '--------------------------------------------------------------------------------------------
         '-QUESTO BLOCCO DEVE AGGIUNGERE LE FUNZIONI DI TERZO LIVELLO A LE I CUI COMANDI--------------------------------'
         '--------------------------------------------------------------------------------------------
-        For Each row_correlate As DataRow In dv_funzioniapprdondite.ToTable.Rows
+        For Each row_correlate As DataRow In dv_funzioniapprofondite.ToTable.Rows
 
             ' Second pass over the same relation rows. quando=1 functions are merged only now,
             ' after the main function, and each takes the next index.
@@ -553,7 +553,7 @@ Public Class generale
     ''' </summary>
     Public Shared Function get_costruiscicomandiVales(id_funzione As String, ds As DataSet, coppia As Boolean, posizione As Boolean) As DataTable
         Dim dt_comandi As New DataTable
-        Dim dv_funzioniapprdondite As DataView
+        Dim dv_funzioniapprofondite As DataView
         Dim indice_funzione As Integer = 0
         '*************************************************************
         ' prima di tutto copio la struttura in un nuovo datatable
@@ -571,12 +571,12 @@ Public Class generale
         ds.Tables("rel_funzione_correlate").DefaultView.RowFilter = "funzione_padre=" & id_funzione
         'quesrto è il controllo che fa su ogni singolo comando
         ds.Tables("rel_funzione_correlate").DefaultView.Sort = " ordine asc"
-        dv_funzioniapprdondite = ds.Tables("rel_funzione_correlate").DefaultView
+        dv_funzioniapprofondite = ds.Tables("rel_funzione_correlate").DefaultView
         '--------------------------------------------------------------------------------------------
         '-QUESTO LOOP CONTROLLA TUTTE LE FUNZIONI CORRELATE ALLA FUNZIONE PRINCIPALE--------------'
         'questo loop serve per inserire indiffintamente i comandi :)
         '--------------------------------------------------------------------------------------------
-        For Each row_correlate As DataRow In dv_funzioniapprdondite.ToTable.Rows
+        For Each row_correlate As DataRow In dv_funzioniapprofondite.ToTable.Rows
             'controllo se la funzioene è quando 0 o quando 1 avere un comando di timeout
             If row_correlate("quando") = 0 Then
                 ds.Tables("funzioni_correlate_comandi").DefaultView.RowFilter = "funzione=" & row_correlate("funzione")
@@ -634,7 +634,7 @@ Public Class generale
         '--------------------------------------------------------------------------------------------
         '-QUESTO BLOCCO DEVE AGGIUNGERE LE FUNZIONI DI TERZO LIVELLO A LE I CUI COMANDI--------------------------------'
         '--------------------------------------------------------------------------------------------
-        For Each row_correlate As DataRow In dv_funzioniapprdondite.ToTable.Rows
+        For Each row_correlate As DataRow In dv_funzioniapprofondite.ToTable.Rows
 
             If row_correlate("quando") = 1 Then
 
@@ -689,7 +689,7 @@ Public Class generale
     ''' <summary>
     ''' Answers are joined with no separator, and delay_line ms pass after each command.
     ''' </summary>
-    Public Shared Function invia_commandi_array(ByRef serialport As System.IO.Ports.SerialPort, ByVal delay_char As Integer, ByVal delay_line As Integer, cmd As ArrayList) As String
+    Public Shared Function invia_comandi_array(ByRef serialport As System.IO.Ports.SerialPort, ByVal delay_char As Integer, ByVal delay_line As Integer, cmd As ArrayList) As String
         Dim risposta As String = ""
         For i = 0 To cmd.Count - 1
             risposta &= sendObdRequest(cmd(i), serialport, True, delay_line, delay_char)
@@ -709,20 +709,20 @@ Public Class generale
         Dim i As Integer = 0
         Dim risposta As String = ""
         ds_risposta = New DataTable
-        Dim copercolonna(1) As DataColumn
+        Dim coppia_primaryKey(1) As DataColumn
         ds_risposta.Columns.Add("id").AutoIncrement = True
         ds_risposta.Columns.Add("comando_id")
         ds_risposta.Columns.Add("comando")
         ds_risposta.Columns.Add("risposta")
         ds_risposta.Columns.Add("combina_risposta").DataType = System.Type.GetType("System.Boolean")
         ds_risposta.Columns("combina_risposta").DefaultValue = False
-        copercolonna(0) = ds_risposta.Columns("id")
+        coppia_primaryKey(0) = ds_risposta.Columns("id")
 
-        ds_risposta.PrimaryKey = copercolonna
+        ds_risposta.PrimaryKey = coppia_primaryKey
         If Not serial.IsOpen Then serial.Open()
 
         If Not IsNothing(dt_cmd) Then
-            Dim auxiliar As String = ""
+            Dim risposta_combinata As String = ""
             For Each row_comando As DataRow In dt_cmd.Rows
                 Try
                     If row_comando("comando").ToString.Trim <> "" Then
@@ -757,13 +757,13 @@ Public Class generale
                             risposta = serial.ReadExisting.ToString.Replace(row_comando("comando"), "").Replace(row_comando("comando"), " ")
                         End If
 
-                        ' auxiliar is reset only when the method is entered. Every combined row
-                        ' therefore carries all earlier combined answers of this call, not just
-                        ' the previous one.
+                        ' risposta_combinata is reset only when the method is entered. Every
+                        ' combined row therefore carries all earlier combined answers of this
+                        ' call, not just the previous one.
                         If row_comando("combina_risposta") = True Then 'sommo la risposta con quella precedente
-                            auxiliar = auxiliar & risposta
-                            ds_risposta = inserisci_risposta(ds_risposta, auxiliar, row_comando("comando"), row_comando("id"), row_comando("combina_risposta"))
-                            crea_messaggio(row_comando, auxiliar)
+                            risposta_combinata = risposta_combinata & risposta
+                            ds_risposta = inserisci_risposta(ds_risposta, risposta_combinata, row_comando("comando"), row_comando("id"), row_comando("combina_risposta"))
+                            crea_messaggio(row_comando, risposta_combinata)
                         Else
                             'in base a combina risposta resetto la risposta
                             ds_risposta = inserisci_risposta(ds_risposta, risposta, row_comando("comando"), row_comando("id"), row_comando("combina_risposta"))
@@ -804,29 +804,29 @@ Public Class generale
     ''' <summary>
     ''' The last match wins; no match returns 0.
     ''' </summary>
-    Public Shared Function get_funzionedifunzioenbase(funzione_base As String, dt_relfunzione_funzioenbase As DataTable)
+    Public Shared Function get_funzionedifunzionebase(funzione_base As String, dt_relfunzione_funzionebase As DataTable)
         Dim id As Integer = 0
-        For i = 0 To dt_relfunzione_funzioenbase.Rows.Count - 1
-            If dt_relfunzione_funzioenbase.Rows(i)("funzione_base") = funzione_base Then
-                id = dt_relfunzione_funzioenbase.Rows(i)("id")
+        For i = 0 To dt_relfunzione_funzionebase.Rows.Count - 1
+            If dt_relfunzione_funzionebase.Rows(i)("funzione_base") = funzione_base Then
+                id = dt_relfunzione_funzionebase.Rows(i)("id")
             End If
         Next
         Return id
     End Function
-    Public Shared Function get_funzionefromfunzioenbase(funzione_base As String, dt_relfunzione_funzioenbase As DataTable)
+    Public Shared Function get_funzionefromfunzionebase(funzione_base As String, dt_relfunzione_funzionebase As DataTable)
         Dim id As Integer = 0
-        For i = 0 To dt_relfunzione_funzioenbase.Rows.Count - 1
-            If dt_relfunzione_funzioenbase.Rows(i)("funzione_base") = funzione_base Then
-                id = dt_relfunzione_funzioenbase.Rows(i)("funzione")
+        For i = 0 To dt_relfunzione_funzionebase.Rows.Count - 1
+            If dt_relfunzione_funzionebase.Rows(i)("funzione_base") = funzione_base Then
+                id = dt_relfunzione_funzionebase.Rows(i)("funzione")
             End If
         Next
         Return id
     End Function
-    Public Shared Function get_funzioneTofunzionebase(funzione As String, dt_relfunzione_funzioenbase As DataTable)
+    Public Shared Function get_funzioneTofunzionebase(funzione As String, dt_relfunzione_funzionebase As DataTable)
         Dim id As Integer = 0
-        For i = 0 To dt_relfunzione_funzioenbase.Rows.Count - 1
-            If dt_relfunzione_funzioenbase.Rows(i)("funzione") = funzione Then
-                id = dt_relfunzione_funzioenbase.Rows(i)("funzione_base")
+        For i = 0 To dt_relfunzione_funzionebase.Rows.Count - 1
+            If dt_relfunzione_funzionebase.Rows(i)("funzione") = funzione Then
+                id = dt_relfunzione_funzionebase.Rows(i)("funzione_base")
             End If
         Next
         Return id
@@ -837,12 +837,12 @@ Public Class generale
     ''' found rows. Example: "41 0c\r\n" with a row "41 0C" gives "".
     ''' </summary>
     Public Shared Function pulisci_stringa_risposta(id_comando As String, id_funzione As String, dt_bonifica As DataTable, stringa As String) As String
-        Dim dv_donifica As New DataView
+        Dim dv_bonifica As New DataView
         dt_bonifica.DefaultView.RowFilter = "comando=" & id_comando & " and funzione=" & id_funzione
-        dv_donifica = dt_bonifica.DefaultView
+        dv_bonifica = dt_bonifica.DefaultView
 
         stringa = stringa.Replace(vbCrLf, "").Replace(vbCr, "")
-        For Each row As DataRow In dv_donifica.ToTable.Rows
+        For Each row As DataRow In dv_bonifica.ToTable.Rows
             stringa = stringa.ToUpper.Replace(row("stringa").ToString.ToUpper, "")
 
         Next
@@ -936,12 +936,12 @@ Public Class generale
             End If
 
             If row_comando("parametro") = True Then
-                risposta_comando = applica_foruma(risposta_comando, row_comando)
+                risposta_comando = applica_formula(risposta_comando, row_comando)
                 array_risultanti.Add(risposta_comando)
             End If
 
             If row_comando("simulazione") = True Then
-                risposta_comando = applica_foruma(risposta_comando, row_comando)
+                risposta_comando = applica_formula(risposta_comando, row_comando)
                 array_risultanti.Add(risposta_comando)
             End If
 
@@ -981,7 +981,7 @@ Public Class generale
     ''' every bracket in the formula. For instance, "[HEXTODEC]*0.25" with the conversion returning
     ''' 6904 becomes "6904*0.25".
     ''' </summary>
-    Public Shared Function applica_foruma(risposta As String, row_regola As DataRow) As String
+    Public Shared Function applica_formula(risposta As String, row_regola As DataRow) As String
         Dim comando As String = row_regola("formula").ToString
         Dim parentesiquadre As String() = GetComandiParentesi(comando)
 
@@ -1009,7 +1009,7 @@ Public Class generale
         End If
         Return risultato
     End Function
-    Public Shared Function applica_forumalacombinata(risposta As String, row_regola As DataRow) As String
+    Public Shared Function applica_formulacombinata(risposta As String, row_regola As DataRow) As String
         Dim comando As String = row_regola("formula").ToString
         Dim parentesiquadre As String() = GetComandiParentesi(comando)
         Dim parentesitonde As String()
@@ -1073,13 +1073,13 @@ Public Class generale
     ''' Example: result RPM=1726 and formula "(rpm)*2" give "1726*2", which evaluates to 3452 when
     ''' valuta_matematica is set.
     ''' </summary>
-    Public Shared Function applicata_formulacombinata(risutalti As DataTable, formula As String, valuta_matematica As Boolean)
+    Public Shared Function applicata_formulacombinata(risultati As DataTable, formula As String, valuta_matematica As Boolean)
         Dim risultato As String
         Dim parentesiquadre As String()
 
         Dim parentesitonde As String()
         Try
-            For Each row_risultato In risutalti.Rows
+            For Each row_risultato In risultati.Rows
                 ' The parentheses are part of the search text, so "(RPM)" does not touch "(RPM2)".
                 formula = formula.ToUpper.Replace("(" & row_risultato("nome").ToString.ToUpper & ")", row_risultato("risultato").ToString)
 
@@ -1170,7 +1170,7 @@ Public Class generale
         If InStr(comando.ToString.ToUpper, "HEXTOASCII", CompareMethod.Text) Then risultato = regole.HexToAscii(valore(0).ToString)
         If InStr(comando.ToString.ToUpper, "POSIZIONEHEX", CompareMethod.Text) Then risultato = regole.PosizioneHex(valore(0).ToString)
         ' These conversions read valore(1) and valore(2). Called with a one-element array, as
-        ' applica_foruma does, they raise IndexOutOfRangeException.
+        ' applica_formula does, they raise IndexOutOfRangeException.
         If InStr(comando.ToString.ToUpper, "POSIZIONEDELPHI2012", CompareMethod.Text) Then risultato = regole.PosizioneHexdelphi2012(valore(0).ToString, valore(1).ToString, valore(2).ToString)
         If InStr(comando.ToString.ToUpper, "POSIZIONERANGEDELPHI3", CompareMethod.Text) Then risultato = regole.PosizioneHexdelphi3(valore(0).ToString, valore(1).ToString, valore(2).ToString)
         If InStr(comando.ToString.ToUpper, "POSIZIONETRECIFRE", CompareMethod.Text) Then risultato = regole.PosizioneHexRangeTreCifre(valore(0).ToString)
@@ -2031,7 +2031,7 @@ Public Class generale
         Dim bt_sender As New Button
         bt_sender = CType(sender, Button)
         Dim id_funzione As String
-        id_funzione = get_funzionefromfunzioenbase(bt_sender.Name.Replace("bt_acquista_", ""), ds_configurazione.Tables("rel_funzione_funzionebase"))
+        id_funzione = get_funzionefromfunzionebase(bt_sender.Name.Replace("bt_acquista_", ""), ds_configurazione.Tables("rel_funzione_funzionebase"))
         Dim indirizzo As String = "http://www.vendor-portal.example/riservato/dettaglio_funzione.aspx?id=" & id_funzione
         Try
             System.Diagnostics.Process.Start(indirizzo)
@@ -2098,15 +2098,15 @@ Public Class generale
             ' prelevo i comandi per la funzione in sessione
             ds_comandi.Tables.Add(get_costruiscicomandi(r_configurazione("funzione").ToString, ds_configurazione))
         Next
-        Dim dt_paramenti As DataTable
+        Dim dt_pagina As DataTable
 
-        dt_paramenti = ds_configurazione.Tables(tabella_current_pagina)
-        dt_paramenti.DefaultView.RowFilter = "funzione_base=" & bt_sender.Name
+        dt_pagina = ds_configurazione.Tables(tabella_current_pagina)
+        dt_pagina.DefaultView.RowFilter = "funzione_base=" & bt_sender.Name
         ' The background timer is stopped before sending so its reads don't interleave with this
         ' sequence on SerialPort1.
         disattiva_background(MainForm.timer_background, Nothing)
 
-        For Each r As DataRow In dt_paramenti.DefaultView.ToTable.Rows
+        For Each r As DataRow In dt_pagina.DefaultView.ToTable.Rows
             If pagina_current = tipo_pagina.PAGINA_VALES Then
                 ds_comandi.Tables.Add(get_costruiscicomandiVales(r("funzione"), ds_configurazione, r("vales_coppia"), r("vales_posizione")))
             Else
@@ -2187,14 +2187,14 @@ Public Class generale
     Public Shared Sub button_addONOFF_Click(sender As Object, e As EventArgs)
         Dim bt_sender As New Button
         bt_sender = CType(sender, Button)
-        simulazione_addvalorebyte(dt_ripetitivi, get_funzionefromfunzioenbase(bt_sender.Name.ToString.Replace("btadd_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
+        simulazione_addvalorebyte(dt_ripetitivi, get_funzionefromfunzionebase(bt_sender.Name.ToString.Replace("btadd_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
 
         Scrivi_log(Current_log, get_nomefunzione(bt_sender.Name.ToString.Replace("btadd_", "")) & "ADD  ---------------------------------", "SIMULAZIONE - ATTIVATO PULSANTE")
     End Sub
     Public Shared Sub button_removeONOFF_Click(sender As Object, e As EventArgs)
         Dim bt_sender As New Button
         bt_sender = CType(sender, Button)
-        simulazione_removevalorebyte(dt_ripetitivi, get_funzionefromfunzioenbase(bt_sender.Name.ToString.Replace("btremove_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
+        simulazione_removevalorebyte(dt_ripetitivi, get_funzionefromfunzionebase(bt_sender.Name.ToString.Replace("btremove_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
         Scrivi_log(Current_log, get_nomefunzione(bt_sender.Name.ToString.Replace("btremove_", "")) & "REMOVE  ---------------------------------", "SIMULAZIONE - DISATTIVA PULSANTE")
     End Sub
     ''' <summary>
@@ -2239,7 +2239,7 @@ Public Class generale
                         comando_byte = comando_byte.Remove(posizioni(i) * 2, valore_byte_new.Length).Insert(posizioni(i) * 2, valore_byte_new)
                     End If
 
-                    ' Find uses the (comando_id, funzione) primary key set by get_comandiripetivi.
+                    ' Find uses the (comando_id, funzione) primary key set by get_comandiripetitivi.
                     ' On a table without that key, or with no matching row, this line throws.
                     ' comando_byte carries over between positions, so each later entry adjusts the
                     ' already changed command.
@@ -2321,13 +2321,13 @@ Public Class generale
     End Sub
     ''' <summary>
     ''' Toggles a function identified by its base id, which is the button name. funzioniattive must
-    ''' be updated before esegui_funzione_buttononoff runs, because get_comandiripetivi reads it to
+    ''' be updated before esegui_funzione_buttononoff runs, because get_comandiripetitivi reads it to
     ''' choose between the real and the simulated command.
     ''' </summary>
     Public Shared Sub button_FunzioneONOFF_Click(sender As Object, e As EventArgs)
         Dim bt_sender As New Button
         bt_sender = CType(sender, Button)
-        Dim id_funzione As String = get_funzionefromfunzioenbase(bt_sender.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
+        Dim id_funzione As String = get_funzionefromfunzionebase(bt_sender.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
         If check_funzioneattiva(bt_sender.Name) Then
             disattivaregolazione(bt_sender, True)
             disattiva_pulsante(bt_sender)
@@ -2359,7 +2359,7 @@ Public Class generale
         Else
             attiva_debug = False
         End If
-        debug_id_funzione = get_funzionefromfunzioenbase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase"))
+        debug_id_funzione = get_funzionefromfunzionebase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase"))
         'prelevo l'id della funzione  in base alla struttura del db
         Select Case pagina_current
             Case tipo_pagina.PAGINA_CONFIGURAZIONI
@@ -2395,7 +2395,7 @@ Public Class generale
         ' Tables(0) needs at least one configuration row for the function; with none it throws.
         ds_comandi.Tables(0).AcceptChanges()
         'inietto tutti i comandi quindi
-        dt_ripetitivi.Merge(get_comandiripetivi(ds_comandi), False)
+        dt_ripetitivi.Merge(get_comandiripetitivi(ds_comandi), False)
         ' Merge with preserveChanges False lets the new values win for existing keys, so a
         ' function re-run after a toggle replaces its old repeat commands.
         dt_ripetitivi.AcceptChanges()
@@ -2411,7 +2411,7 @@ Public Class generale
     End Sub
     ''' <summary>
     ''' Rebuilds dt_ripetitivi from scratch from all functions in funzioniattive. Reset clears rows,
-    ''' columns and constraints, so the table takes the schema of get_comandiripetivi's result
+    ''' columns and constraints, so the table takes the schema of get_comandiripetitivi's result
     ''' through Merge.
     ''' </summary>
     Public Shared Sub esegui_funzione_parametri(ByVal id_funzione As String)
@@ -2426,7 +2426,7 @@ Public Class generale
 
 
         For i = 0 To funzioniattive.Count - 1
-            ds_configurazione.Tables("funzioni_parametri").DefaultView.RowFilter = "funzione=" & get_funzionefromfunzioenbase(funzioniattive(i).ToString, ds_configurazione.Tables("rel_funzione_funzionebase"))
+            ds_configurazione.Tables("funzioni_parametri").DefaultView.RowFilter = "funzione=" & get_funzionefromfunzionebase(funzioniattive(i).ToString, ds_configurazione.Tables("rel_funzione_funzionebase"))
 
 
             For Each r_configurazione As DataRow In ds_configurazione.Tables("funzioni_parametri").DefaultView.ToTable.Rows
@@ -2437,7 +2437,7 @@ Public Class generale
         Next
 
         dt_ripetitivi.Reset()
-        dt_ripetitivi.Merge(get_comandiripetivi(ds_comandi), False)
+        dt_ripetitivi.Merge(get_comandiripetitivi(ds_comandi), False)
         dt_ripetitivi.AcceptChanges()
         If dt_ripetitivi.Rows.Count > 0 Then
             MainForm.timer_letturaparametri.Stop()
@@ -2462,7 +2462,7 @@ Public Class generale
         End If
 
 
-        debug_id_funzione = get_funzionefromfunzioenbase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase"))
+        debug_id_funzione = get_funzionefromfunzionebase(id_funzione, ds_configurazione.Tables("rel_funzione_funzionebase"))
         ds_comandi_controesegui.Tables.Clear()
         ds_configurazione.Tables("funzioni_simulazione").DefaultView.RowFilter = "funzione=" & debug_id_funzione
         For Each r As DataRow In ds_configurazione.Tables("funzioni_simulazione").DefaultView.ToTable.Rows
@@ -2472,7 +2472,7 @@ Public Class generale
 
         ' Replaces dt_ripetitivi with a new table, dropping earlier repeat rows and any byte
         ' adjustments. The background timer stopped above is not restarted in this method.
-        dt_ripetitivi = get_comandiripetivi(ds_comandi_controesegui)
+        dt_ripetitivi = get_comandiripetitivi(ds_comandi_controesegui)
 
 
         If dt_ripetitivi.Rows.Count > 0 Then
@@ -2484,7 +2484,7 @@ Public Class generale
     ''' <summary>
     ''' Only recolours the active buttons; funzioniattive keeps its entries.
     ''' </summary>
-    Public Shared Sub disattivi_pusantiattivi(ByRef form As Form)
+    Public Shared Sub disattiva_pulsantiattivi(ByRef form As Form)
         Dim bt_find As New Button
         For i = 0 To funzioniattive.Count - 1
             bt_find = form.Controls.Find(funzioniattive(i), True).FirstOrDefault
@@ -2546,7 +2546,7 @@ Public Class generale
         Dim panel_funzionebase As FlowLayoutPanel = bt_sender.Parent
         Dim nomefunzione As String = bt_sender.Name
         Dim newtextbox_parametro As New TextBox
-        If regolazione And checkfunzione_regolatore(get_funzionefromfunzioenbase(nomefunzione, ds_configurazione.Tables("rel_funzione_funzionebase")), ds_configurazione.Tables("funzioni_comandi")) Then
+        If regolazione And checkfunzione_regolatore(get_funzionefromfunzionebase(nomefunzione, ds_configurazione.Tables("rel_funzione_funzionebase")), ds_configurazione.Tables("funzioni_comandi")) Then
 
 
             newbuttonadd.Font = New System.Drawing.Font("Segoe Condensed", 14.26415!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2587,7 +2587,7 @@ Public Class generale
         nomefunzione = bt_sender.Name
         Dim newtextbox_parametro As New TextBox
 
-        If regolazione And checkfunzione_regolatore(get_funzionefromfunzioenbase(nomefunzione, ds_configurazione.Tables("rel_funzione_funzionebase")), ds_configurazione.Tables("funzioni_comandi")) Then
+        If regolazione And checkfunzione_regolatore(get_funzionefromfunzionebase(nomefunzione, ds_configurazione.Tables("rel_funzione_funzionebase")), ds_configurazione.Tables("funzioni_comandi")) Then
             newbuttonadd = MainForm.Controls.Find("btadd_" & nomefunzione, True).FirstOrDefault
             newbuttonremove = MainForm.Controls.Find("btremove_" & nomefunzione, True).FirstOrDefault
             newtextbox_parametro = MainForm.Controls.Find("txtreg_" & nomefunzione, True).FirstOrDefault
@@ -2617,7 +2617,7 @@ Public Class generale
         newlabel_parametro.Name = "lb_" & tx_id.ToString
         newlabel_parametro.AutoSize = True
         If My.Settings.attiva_debug Then
-            AddHandler newtext_parametro.MouseDoubleClick, AddressOf txt_mouseclick
+            AddHandler newtext_parametro.MouseDoubleClick, AddressOf txt_mousedoubleclick
             AddHandler newtext_parametro.MouseHover, AddressOf txt_mousehover
             AddHandler newtext_parametro.MouseLeave, AddressOf txt_mouseleave
         End If
@@ -2627,10 +2627,10 @@ Public Class generale
 
         controlla_funzioneacquisto(newtext_parametro, tx_id, panel)
     End Function
-    Public Shared Sub txt_mouseclick(sender As Object, e As EventArgs)
+    Public Shared Sub txt_mousedoubleclick(sender As Object, e As EventArgs)
         Dim current_txt As New TextBox
         current_txt = sender
-        debug_id_funzione = get_funzionefromfunzioenbase(current_txt.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
+        debug_id_funzione = get_funzionefromfunzionebase(current_txt.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
 
     End Sub
     Public Shared Sub txt_mousehover(sender As Object, e As EventArgs)
@@ -2893,8 +2893,8 @@ Public Class generale
         Return totale
     End Function
 
-    Public Shared Sub databa_carrello(ByRef gv As DataGridView, autogeneratecolum As Boolean)
-        gv.AutoGenerateColumns = autogeneratecolum
+    Public Shared Sub datab_carrello(ByRef gv As DataGridView, autogeneratecolumns As Boolean)
+        gv.AutoGenerateColumns = autogeneratecolumns
         gv.DataSource = dt_carrello
     End Sub
     Public Enum tipo_richiesta

@@ -67,10 +67,10 @@ Public Class DecodificaTests
 
     <Fact>
     Public Sub Applica_foruma_valuta_solo_con_valuta_matematica()
-        Assert.Equal("1726", generale.applica_foruma("1AF8", Regola("[HEXTODEC]*0.25", True)))
-        Assert.Equal("6904", generale.applica_foruma("1AF8", Regola("[HEXTODEC]*0.25", False)))
+        Assert.Equal("1726", generale.applica_formula("1AF8", Regola("[HEXTODEC]*0.25", True)))
+        Assert.Equal("6904", generale.applica_formula("1AF8", Regola("[HEXTODEC]*0.25", False)))
         ' An expression NCalc can't read comes back as the substituted formula.
-        Assert.Equal("6904*/", generale.applica_foruma("1AF8", Regola("[HEXTODEC]*/", True)))
+        Assert.Equal("6904*/", generale.applica_formula("1AF8", Regola("[HEXTODEC]*/", True)))
     End Sub
 
     <Fact>

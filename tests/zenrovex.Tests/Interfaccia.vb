@@ -122,7 +122,7 @@ Public Class Interfaccia
                        Try
                            corpo(main)
                        Finally
-                           generale.disabilia_timers_Strumento()
+                           generale.disabilita_timers_Strumento()
                            ' The log is written in the startup folder (the test host's).
                            If variabili.Current_log <> "" Then IO.File.Delete(IO.Path.Combine(Application.StartupPath, variabili.Current_log))
                        End Try
