@@ -104,14 +104,14 @@ Namespace Mono.WebKit
         Public ReadOnly Property Initialized As Boolean = True Implements IWebBrowser.Initialized
         Public Property Offline As Boolean Implements IWebBrowser.Offline
         Public ReadOnly Property Window As IWindow Implements IWebBrowser.Window
-        Public ReadOnly Property Indietro As Boolean Implements INavigation.CanGoBack, INavigation.CanGoForward
+        Public ReadOnly Property PuoNavigare As Boolean Implements INavigation.CanGoBack, INavigation.CanGoForward
         Public ReadOnly Property HistoryCount As Integer Implements INavigation.HistoryCount
         Public Event Alert As AlertEventHandler Implements IWebBrowser.Alert
         Public Event ContextMenuShown As ContextMenuEventHandler Implements IWebBrowser.ContextMenuShown
         ' Declared with its parameters: Visual Basic declares no event of a delegate type that returns a value.
         Public Event CreateNewWindow(sender As Object, e As CreateNewWindowEventArgs) Implements IWebBrowser.CreateNewWindow
         Public Event Focus As EventHandler Implements IWebBrowser.Focus
-        Public Event Nodo As NodeEventHandler Implements IWebBrowser.KeyDown, IWebBrowser.KeyPress, IWebBrowser.KeyUp, IWebBrowser.MouseClick, IWebBrowser.MouseDoubleClick, IWebBrowser.MouseDown, IWebBrowser.MouseEnter, IWebBrowser.MouseLeave, IWebBrowser.MouseMove, IWebBrowser.MouseUp
+        Public Event Input As NodeEventHandler Implements IWebBrowser.KeyDown, IWebBrowser.KeyPress, IWebBrowser.KeyUp, IWebBrowser.MouseClick, IWebBrowser.MouseDoubleClick, IWebBrowser.MouseDown, IWebBrowser.MouseEnter, IWebBrowser.MouseLeave, IWebBrowser.MouseMove, IWebBrowser.MouseUp
         Public Event LoadCommited As LoadCommitedEventHandler Implements IWebBrowser.LoadCommited
         Public Event LoadStarted As LoadStartedEventHandler Implements IWebBrowser.LoadStarted
         Public Event NavigationRequested As NavigationRequestedEventHandler Implements IWebBrowser.NavigationRequested

@@ -78,18 +78,18 @@ Public Class Servizio
     End Sub
 
     ' A whole-number argument for a filter expression ("" and text give 0).
-    Private Shared Function N(valore As Object) As Long
+    Private Shared Function Intero(valore As Object) As Long
         Return CLng(Val(valore))
     End Function
 
     ' The text as a filter literal.
-    Private Shared Function Q(valore As String) As String
+    Private Shared Function Letterale(valore As String) As String
         Return "'" & If(valore, "").Replace("'", "''") & "'"
     End Function
 
     ' "campo = valore", or any row when the program passes 0 for "all".
     Private Shared Function Uguale(campo As String, valore As Object) As String
-        Return If(N(valore) = 0, "1=1", campo & "=" & N(valore))
+        Return If(Intero(valore) = 0, "1=1", campo & "=" & Intero(valore))
     End Function
 
     ' One table with the chosen columns, in that order, of the rows that pass the filter.
@@ -101,7 +101,7 @@ Public Class Servizio
     End Function
 
     Private Shared Function TrovaUtente(user_id As String, password As String) As DataRow
-        Return dati.Tables("utenti").Select("user_id=" & Q(user_id) & " and password=" & Q(password)).FirstOrDefault
+        Return dati.Tables("utenti").Select("user_id=" & Letterale(user_id) & " and password=" & Letterale(password)).FirstOrDefault
     End Function
 
     ' Every operation that takes credentials refuses wrong ones.
@@ -127,12 +127,12 @@ Public Class Servizio
 
     Public Function nome_cliente(user_id As String, utente As String, password As String) As String Implements IService.nome_cliente
         Controlla(utente, password)
-        Return dati.Tables("utenti").Select("user_id=" & Q(user_id)).Select(Function(r) CStr(r("nome_cliente"))).FirstOrDefault
+        Return dati.Tables("utenti").Select("user_id=" & Letterale(user_id)).Select(Function(r) CStr(r("nome_cliente"))).FirstOrDefault
     End Function
 
     Public Function Getidutente(user_id As String, utente As String, password As String) As String Implements IService.Getidutente
         Controlla(utente, password)
-        Return dati.Tables("utenti").Select("user_id=" & Q(user_id)).Select(Function(r) CStr(r("id_utente"))).FirstOrDefault
+        Return dati.Tables("utenti").Select("user_id=" & Letterale(user_id)).Select(Function(r) CStr(r("id_utente"))).FirstOrDefault
     End Function
 
     Public Function Check_codicepromozione(utente As String, password As String, codicepromozione As String) As DataSet Implements IService.Check_codicepromozione
@@ -140,7 +140,7 @@ Public Class Servizio
         Dim dt As New DataTable("promozione")
         dt.Columns.Add("esito", GetType(Boolean))
         dt.Columns.Add("descrizione")
-        Dim trovato As DataRow = dati.Tables("promozioni").Select("codice=" & Q(If(codicepromozione, "").Trim)).FirstOrDefault
+        Dim trovato As DataRow = dati.Tables("promozioni").Select("codice=" & Letterale(If(codicepromozione, "").Trim)).FirstOrDefault
         dt.Rows.Add(Not IsNothing(trovato), If(IsNothing(trovato), "", trovato("descrizione")))
         Dim ds As New DataSet
         ds.Tables.Add(dt)
@@ -152,17 +152,17 @@ Public Class Servizio
     End Function
 
     Public Function Getcomune(id_provincia As String) As DataSet Implements IService.Getcomune
-        Return Risposta("comuni", "codice_provincia=" & N(id_provincia), "", "codice_comune", "nome_comune")
+        Return Risposta("comuni", "codice_provincia=" & Intero(id_provincia), "", "codice_comune", "nome_comune")
     End Function
 
     Public Function Verificaemail(email As String) As Boolean Implements IService.Verificaemail
-        Dim filtro As String = "email=" & Q(If(email, "").Trim)
+        Dim filtro As String = "email=" & Letterale(If(email, "").Trim)
         Return dati.Tables("utenti").Select(filtro).Length + dati.Tables("registrazioni").Select(filtro).Length > 0
     End Function
 
     Public Function invia_registrazione(email As String, password As String, tipo_utente As String, codice_fiscale As String, partita_iva As String, ragione_sociale As String, nome As String, cognome As String, indirizzo As String, cap As String, provincia As String, comune As String, telefono As String, cellulare As String) As Boolean Implements IService.invia_registrazione
         ' A partita IVA that already has an account or a registration is refused.
-        If dati.Tables("utenti").Select("piva=" & Q(partita_iva)).Length + dati.Tables("registrazioni").Select("partita_iva=" & Q(partita_iva)).Length > 0 Then Return False
+        If dati.Tables("utenti").Select("piva=" & Letterale(partita_iva)).Length + dati.Tables("registrazioni").Select("partita_iva=" & Letterale(partita_iva)).Length > 0 Then Return False
         dati.Tables("registrazioni").Rows.Add(email.Trim, password, tipo_utente, codice_fiscale, partita_iva, ragione_sociale, nome, cognome, indirizzo, cap, provincia, comune, telefono, cellulare)
         Salva()
         Return True
@@ -201,31 +201,31 @@ Public Class Servizio
 
     Public Function GetImpianti_codicemotoresistema(codice_motore As String, impianto As String, utente As String, password As String) As DataSet Implements IService.GetImpianti_codicemotoresistema
         Controlla(utente, password)
-        Return Risposta("impianti", "id_codicemotore=" & N(codice_motore) & " and " & Uguale("id_sistema", impianto), "nome", "id", "nome")
+        Return Risposta("impianti", "id_codicemotore=" & Intero(codice_motore) & " and " & Uguale("id_sistema", impianto), "nome", "id", "nome")
     End Function
 
     ' The vehicles an instrument can diagnose: those with a plant it has a configuration for.
     Private Shared Function CodiciStrumento(id_strumento As String) As String
-        Return Tra("id", "codici_motore", "id", Tra("id", "impianti", "id_codicemotore", Tra("id", "impianti_strumento", "id_impianto", "id_strumento=" & N(id_strumento))))
+        Return Tra("id", "codici_motore", "id", Tra("id", "impianti", "id_codicemotore", Tra("id", "impianti_strumento", "id_impianto", "id_strumento=" & Intero(id_strumento))))
     End Function
 
-    Private Shared Function Di(colonna As String, id_strumento As String) As String
+    Private Shared Function TraStrumento(colonna As String, id_strumento As String) As String
         Return Tra("id", "codici_motore", colonna, CodiciStrumento(id_strumento))
     End Function
 
     Public Function GetMarca_funzioni_strumento(value As Integer, utente As String, password As String, id_Strumento As String) As DataSet Implements IService.GetMarca_funzioni_strumento
         Controlla(utente, password)
-        Return Risposta("marche", Uguale("id", value) & " and " & Di("id_marca", id_Strumento), "nome", "id", "nome")
+        Return Risposta("marche", Uguale("id", value) & " and " & TraStrumento("id_marca", id_Strumento), "nome", "id", "nome")
     End Function
 
     Public Function GetModelli_funzioni_strumento(value As Integer, utente As String, password As String, id_strumento As String) As DataSet Implements IService.GetModelli_funzioni_strumento
         Controlla(utente, password)
-        Return Risposta("modelli", Uguale("id_marca", value) & " and " & Di("id_modello", id_strumento), "nome", "id", "nome")
+        Return Risposta("modelli", Uguale("id_marca", value) & " and " & TraStrumento("id_modello", id_strumento), "nome", "id", "nome")
     End Function
 
     Public Function GetMotorizzazioni_funzioni_strumento(value As Integer, utente As String, password As String, id_Strumento As String) As DataSet Implements IService.GetMotorizzazioni_funzioni_strumento
         Controlla(utente, password)
-        Return Risposta("motorizzazioni", Uguale("id_modello", value) & " and " & Di("id_motorizzazione", id_Strumento), "nome", "id", "nome")
+        Return Risposta("motorizzazioni", Uguale("id_modello", value) & " and " & TraStrumento("id_motorizzazione", id_Strumento), "nome", "id", "nome")
     End Function
 
     Public Function GetCodiceMotore_funzioni_strumento(id_marca As Integer, id_modello As Integer, id_motorizzazione As Integer, utente As String, password As String, id_strumento As String) As DataSet Implements IService.GetCodiceMotore_funzioni_strumento
@@ -235,12 +235,12 @@ Public Class Servizio
 
     Public Function GetSistema_codicemotore_funzioni_strumento(value As Integer, utente As String, password As String, id_Strumento As String) As DataSet Implements IService.GetSistema_codicemotore_funzioni_strumento
         Controlla(utente, password)
-        Return Risposta("sistemi", Tra("id", "impianti", "id_sistema", "id_codicemotore=" & value & " and " & Tra("id", "impianti_strumento", "id_impianto", "id_strumento=" & N(id_Strumento))), "nome", "id", "nome", "padre")
+        Return Risposta("sistemi", Tra("id", "impianti", "id_sistema", "id_codicemotore=" & value & " and " & Tra("id", "impianti_strumento", "id_impianto", "id_strumento=" & Intero(id_Strumento))), "nome", "id", "nome", "padre")
     End Function
 
     Public Function GetImpianti_codicemotoresistema_funzioni(codice_motore As String, impianto As String, utente As String, password As String) As DataSet Implements IService.GetImpianti_codicemotoresistema_funzioni
         Controlla(utente, password)
-        Return Risposta("impianti", "id_codicemotore=" & N(codice_motore) & " and " & Uguale("id_sistema", impianto) & " and " & Tra("id", "impianti_strumento", "id_impianto", "1=1"), "nome", "id", "nome")
+        Return Risposta("impianti", "id_codicemotore=" & Intero(codice_motore) & " and " & Uguale("id_sistema", impianto) & " and " & Tra("id", "impianti_strumento", "id_impianto", "1=1"), "nome", "id", "nome")
     End Function
 
     '--------------------------------------------------------------------- schede
@@ -265,7 +265,7 @@ Public Class Servizio
 
     Public Function Getpermessoletturascheda(user_id As String, tipo_scheda As Integer, id_scheda As String, utente As String, password As String) As Boolean Implements IService.Getpermessoletturascheda
         Controlla(utente, password)
-        Return dati.Tables("permessi_schede").Select("id_utente=" & Q(user_id) & " and tipo_scheda=" & tipo_scheda & " and id_scheda=" & N(id_scheda)).Length > 0
+        Return dati.Tables("permessi_schede").Select("id_utente=" & Letterale(user_id) & " and tipo_scheda=" & tipo_scheda & " and id_scheda=" & Intero(id_scheda)).Length > 0
     End Function
 
     Public Function Getschedaanomalia(value As Integer, utente As String, password As String) As DataSet Implements IService.Getschedaanomalia
@@ -280,19 +280,19 @@ Public Class Servizio
 
     Public Function GetAllegati(utente As String, password As String, tipo_scheda As String, id_scheda As String) As DataSet Implements IService.GetAllegati
         Controlla(utente, password)
-        Dim ds As DataSet = Risposta("allegati", "tipo_scheda=" & Q(tipo_scheda) & " and id_scheda=" & N(id_scheda), "file_nomefile", "id", "file_nomefile")
+        Dim ds As DataSet = Risposta("allegati", "tipo_scheda=" & Letterale(tipo_scheda) & " and id_scheda=" & Intero(id_scheda), "file_nomefile", "id", "file_nomefile")
         ' The sheet's id under the column of its kind, 0 under the other.
         ds.Tables(0).Columns.Add("bancadati", GetType(Integer)).DefaultValue = 0
         ds.Tables(0).Columns.Add("anomalia", GetType(Integer)).DefaultValue = 0
         For Each r As DataRow In ds.Tables(0).Rows
-            r(If(tipo_scheda = "BANCADATI", "bancadati", "anomalia")) = N(id_scheda)
+            r(If(tipo_scheda = "BANCADATI", "bancadati", "anomalia")) = Intero(id_scheda)
         Next
         Return ds
     End Function
 
     Public Function GetGalleria(utente As String, password As String, tipo_scheda As String, id_scheda As String) As DataSet Implements IService.GetGalleria
         Controlla(utente, password)
-        Return Risposta("galleria", "tipo_scheda=" & Q(tipo_scheda) & " and id_scheda=" & N(id_scheda), "id", "id", "path", "nome_file")
+        Return Risposta("galleria", "tipo_scheda=" & Letterale(tipo_scheda) & " and id_scheda=" & Intero(id_scheda), "id", "id", "path", "nome_file")
     End Function
 
     Public Function inviaticket(id_marca As Integer, id_modello As Integer, id_motorizzazione As Integer, id_codicemotore As Integer, id_sistema As Integer, id_impianto As Integer, telaio As String, anno As String, sistema As String, diagno As String, nome_file As String, file As Byte(), codici_erorre As String, descrizioen As String, user_id As String, targa As String, km_tot As String, centralina_errore As String, diagnosi_utilizzata As String, utente As String, password As String) As Boolean Implements IService.inviaticket
@@ -310,7 +310,7 @@ Public Class Servizio
     '--------------------------------------------------------------------- strumenti
     Public Function GetStrumenti(utente As String, password As String) As DataSet Implements IService.GetStrumenti
         Controlla(utente, password)
-        Dim ds = Risposta("strumenti", Tra("id_strumento", "strumenti_utente", "id_strumento", "user_id=" & Q(utente)), "id_strumento", "id_strumento", "nome", "attiva_calcolo", "forza_porta", "seriale_nomeporta", "seriale_velocita", "attivo_tds_debug", "disattiva_checkacquisto")
+        Dim ds = Risposta("strumenti", Tra("id_strumento", "strumenti_utente", "id_strumento", "user_id=" & Letterale(utente)), "id_strumento", "id_strumento", "nome", "attiva_calcolo", "forza_porta", "seriale_nomeporta", "seriale_velocita", "attivo_tds_debug", "disattiva_checkacquisto")
         ' The purchase checks stay on, whatever the data holds (as no function comes back bought).
         For Each r As DataRow In ds.Tables(0).Rows
             r("disattiva_checkacquisto") = False
@@ -331,7 +331,7 @@ Public Class Servizio
 
     Public Function GetConnettore(utente As String, password As String, id_strumento As String, id_impianto As String) As DataSet Implements IService.GetConnettore
         Controlla(utente, password)
-        Return Risposta("connettori", "id_strumento=" & N(id_strumento) & " and id_impianto=" & N(id_impianto), "id", "id", "nome", "descrizione")
+        Return Risposta("connettori", "id_strumento=" & Intero(id_strumento) & " and id_impianto=" & Intero(id_impianto), "id", "id", "nome", "descrizione")
     End Function
 
     ' The configuration of an instrument for a plant, from configurazioni/strumento_<id>_impianto_<id>.xml;
@@ -339,7 +339,7 @@ Public Class Servizio
     Public Function Getconfigurazionestrumento(id_impianto As String, id_marca As String, id_modello As String, id_motorizzazione As String, id_codicemotore As String, id_strumento As String, utente As String, password As String) As DataSet Implements IService.Getconfigurazionestrumento
         Controlla(utente, password)
         Dim ds As New DataSet("configurazione")
-        Dim nome As String = Path.Combine(cartella_dati, "configurazioni", "strumento_" & N(id_strumento) & "_impianto_" & N(id_impianto) & ".xml")
+        Dim nome As String = Path.Combine(cartella_dati, "configurazioni", "strumento_" & Intero(id_strumento) & "_impianto_" & Intero(id_impianto) & ".xml")
         If File.Exists(nome) Then ds.ReadXml(nome, XmlReadMode.ReadSchema)
         If ds.Tables.Contains("funzioni_base") Then
             For Each r As DataRow In ds.Tables("funzioni_base").Rows
@@ -352,32 +352,32 @@ Public Class Servizio
     '--------------------------------------------------------------------- pannello utente
     Public Function Getpannelloutente_Datianagrafici(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_Datianagrafici
         Controlla(utente, password)
-        Return Risposta("utenti", "user_id=" & Q(utente), "", "ragione_sociale", "piva", "cf_piva", "email", "nome", "cognome", "indirizzo", "cap", "telefono", "cellulare")
+        Return Risposta("utenti", "user_id=" & Letterale(utente), "", "ragione_sociale", "piva", "cf_piva", "email", "nome", "cognome", "indirizzo", "cap", "telefono", "cellulare")
     End Function
 
     Public Function Getpannelloutente_fatture(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_fatture
         Controlla(utente, password)
-        Return Risposta("fatture", "user_id=" & Q(utente), "data_ordine desc", "numero_fattura", "id", "data_ordine", "Totale")
+        Return Risposta("fatture", "user_id=" & Letterale(utente), "data_ordine desc", "numero_fattura", "id", "data_ordine", "Totale")
     End Function
 
     Public Function Getpannelloutente_ordini(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_ordini
         Controlla(utente, password)
-        Return Risposta("ordini", "user_id=" & Q(utente), "data_ordine desc", "numero_fattura", "id", "data_ordine", "Totale")
+        Return Risposta("ordini", "user_id=" & Letterale(utente), "data_ordine desc", "numero_fattura", "id", "data_ordine", "Totale")
     End Function
 
     Public Function Getpannelloutente_coupon(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_coupon
         Controlla(utente, password)
-        Return Risposta("coupon", "user_id=" & Q(utente), "", "Codice", "Descrizione", "data_utilizzo")
+        Return Risposta("coupon", "user_id=" & Letterale(utente), "", "Codice", "Descrizione", "data_utilizzo")
     End Function
 
     Public Function Getpannelloutente_servizi(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_servizi
         Controlla(utente, password)
-        Return Risposta("servizi", "user_id=" & Q(utente), "data_acquisto", "prodotto", "data_acquisto", "data_inizio", "data_scadenza")
+        Return Risposta("servizi", "user_id=" & Letterale(utente), "data_acquisto", "prodotto", "data_acquisto", "data_inizio", "data_scadenza")
     End Function
 
     Public Function Getpannelloutente_strumenti(utente As String, password As String) As DataSet Implements IService.Getpannelloutente_strumenti
         Controlla(utente, password)
-        Dim ds As DataSet = Risposta("strumenti_utente", "user_id=" & Q(utente), "id_strumento", "id_strumento", "descrizione")
+        Dim ds As DataSet = Risposta("strumenti_utente", "user_id=" & Letterale(utente), "id_strumento", "id_strumento", "descrizione")
         Dim dt As DataTable = ds.Tables(0)
         dt.Columns.Add("nome_strumento").SetOrdinal(0)
         For Each r As DataRow In dt.Rows
@@ -401,7 +401,7 @@ Public Class Servizio
 
     Public Function Get_carrello_prodotti(utente As String, password As String, id_categoria As String) As DataSet Implements IService.Get_carrello_prodotti
         Controlla(utente, password)
-        Return Risposta("prodotti", "id_categoria=" & N(id_categoria), "titolo", "titolo", "codice_prodotto", "prezzo", "id")
+        Return Risposta("prodotti", "id_categoria=" & Intero(id_categoria), "titolo", "titolo", "codice_prodotto", "prezzo", "id")
     End Function
 End Class
 
