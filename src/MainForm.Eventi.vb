@@ -498,7 +498,7 @@ Partial Public Class MainForm
     End If
   End Sub
   Public Sub carica_pannelloutente_datianagrafici()
-    Dim dt As New DataTable
+    Dim dt As DataTable
     Dim rw As DataRow
 
     dt = pannello_utente.get_pannelloutente_datianagrafici
@@ -521,7 +521,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_pannelloutente_fatture()
-    Dim ds As New DataSet
+    Dim ds As DataSet
 
     ds = pannello_utente.get_pannelloutente_fatture
     gv_pannelloutente_listafatture.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
@@ -533,7 +533,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_pannelloutente_coupon()
-    Dim dt As New DataTable
+    Dim dt As DataTable
 
     dt = pannello_utente.get_pannelloutente_coupon
     gv_pannelloutente_listacoupon.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
@@ -542,7 +542,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_pannelloutente_servizi()
-    Dim dt As New DataTable
+    Dim dt As DataTable
 
     dt = pannello_utente.get_pannelloutente_servizi
     gv_pannelloutente_servizi.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
@@ -551,7 +551,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_pannelloutente_strumenti()
-    Dim dt As New DataTable
+    Dim dt As DataTable
 
     dt = pannello_utente.get_pannelloutente_strumenti
     gv_pannelloutente_strumenti.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
@@ -560,7 +560,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_pannelloutente_ordini()
-    Dim ds As New DataSet
+    Dim ds As DataSet
 
     ds = pannello_utente.get_pannelloutente_ordini
     ' Orders are bound to the invoice grid, which the orders page shows, replacing whatever list
@@ -572,7 +572,7 @@ Partial Public Class MainForm
   End Sub
 
   Public Sub carica_carrello()
-    Dim dt As New DataTable
+    Dim dt As DataTable
     Dim rw As DataRow
     Dim nodo_categ As TreeNode
 

@@ -8,8 +8,8 @@ Partial Public Class MainForm
         ' Background commands are stopped first so they don't use SerialPort1 while this page's
         ' commands are sent.
         disattiva_background(timer_background)
-        Dim dt_questecomponenti As New DataTable
-        Dim view_base As New DataView
+        Dim dt_questecomponenti As DataTable
+        Dim view_base As DataView
         Dim view_tipofunzione As New DataView
         Dim dt_ris_attuatori As New DataTable
         Dim debug_funzione As String
@@ -84,7 +84,7 @@ Partial Public Class MainForm
 
 
         Dim function_timer_letturaparametri_Tick_sender As String = ""
-        Dim dt_impianto_errori As New DataTable
+        Dim dt_impianto_errori As DataTable
         Dim dt_risultatiguasti As New DataTable
 
 
@@ -131,7 +131,7 @@ Partial Public Class MainForm
         disattiva_background(timer_background)
 
 
-        Dim dt_funzioni_pulsanti As New DataTable
+        Dim dt_funzioni_pulsanti As DataTable
 
         ds_configurazione.Tables("funzioni_base").DefaultView.RowFilter = "nomepagina='Vales'"
         dt_funzioni_pulsanti = ds_configurazione.Tables("funzioni_base").DefaultView.ToTable()
@@ -644,7 +644,7 @@ Partial Public Class MainForm
         ' RowIndex -1 is the header row. Cells(0) is used as the key for the extended description,
         ' so the first grid column must hold it.
         If e.RowIndex > -1 Then
-            Dim dr_guasto As New DataGridViewRow
+            Dim dr_guasto As DataGridViewRow
 
 
             dr_guasto = gv_listaerrori.Rows(e.RowIndex)

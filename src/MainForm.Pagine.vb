@@ -51,7 +51,7 @@ Partial Public Class MainForm
     ''' page name that contains "_" or "bt_" would give a wrong name and page id here.
     ''' </summary>
     Private Sub clickpagina(ByVal sender As Object, ByVal e As EventArgs)
-        Dim newButton As New Button
+        Dim newButton As Button
         Dim nomePulsante As String = ""
         newButton = sender
         nomePulsante = newButton.Name.Replace("bt_", "")
@@ -299,8 +299,8 @@ Partial Public Class MainForm
 
         disattiva_background(timer_background, Nothing)
 
-        Dim dtformcreapagina As New DataTable
-        Dim dv4 As New DataView
+        Dim dtformcreapagina As DataTable
+        Dim dv4 As DataView
         Dim dv5 As New DataView
         Dim dtrisposta As New DataTable
         Dim id_funzione As String
@@ -355,8 +355,8 @@ Partial Public Class MainForm
 
         disattiva_background(timer_background, Nothing)
 
-        Dim dtformcreapagina As New DataTable
-        Dim dv4 As New DataView
+        Dim dtformcreapagina As DataTable
+        Dim dv4 As DataView
         Dim dv5 As New DataView
         Dim dtrisposta As New DataTable
         Dim id_funzione As String

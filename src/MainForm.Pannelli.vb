@@ -62,8 +62,8 @@ Partial Public Class MainForm
             Case generale.tipo_servizio.BANCADATI
                 variabili.dt_Categoria = generale.get_bancadaticategoria
                 Dim combo As New ComboBox
-                Dim dv As New DataView
-                Dim dtTemp As New DataTable
+                Dim dv As DataView
+                Dim dtTemp As DataTable
                 Dim row As DataRow = variabili.dt_Categoria.NewRow
                 row("id") = 0
                 row("padre") = 0
@@ -99,8 +99,8 @@ Partial Public Class MainForm
             Case generale.tipo_servizio.ANOMALIE
                 variabili.dt_Categoria = generale.get_sistema
                 Dim combo As New ComboBox
-                Dim dv As New DataView
-                Dim dtTemp As New DataTable
+                Dim dv As DataView
+                Dim dtTemp As DataTable
                 Dim row As DataRow = variabili.dt_Categoria.NewRow
                 row("id") = 0
                 row("padre") = 0
@@ -172,7 +172,7 @@ Partial Public Class MainForm
 
 
     Public Sub datab_ticket_impianto()
-        Dim dt As New DataTable
+        Dim dt As DataTable
         dt = generale.get_impianto_codicemotoresistema(variabili.id_selezionaauto_codicemotore, variabili.id_Selezionaauto_sistema)
         dp_ticket_impianto.DataSource = dt
         dp_ticket_impianto.ValueMember = "id"
@@ -180,7 +180,7 @@ Partial Public Class MainForm
         Dim row As DataRow
     End Sub
     Public Sub datab_ticket_categoria()
-        Dim dv As New DataView
+        Dim dv As DataView
         ' Copies the selection into the ticket fields, so checking tree nodes does not change the
         ' vehicle selection.
         variabili.id_sistema_ticket = variabili.id_Selezionaauto_sistema
@@ -223,7 +223,7 @@ Partial Public Class MainForm
         Dim childNode As TreeNode
         Dim userMark As Boolean = False
 
-        Dim dt As New DataTable
+        Dim dt As DataTable
         Dim dv As New DataView
 
         ' Sets the filter on the shared view that datab_ticket_categoria created. ToTable copies
@@ -282,7 +282,7 @@ Partial Public Class MainForm
             DeselectChildNodes(e.Node.Nodes)
             variabili.id_categoria_ticket = e.Node.Name
             variabili.nome_categoria_ticket = e.Node.Text
-            Dim dt_impianto As New DataTable
+            Dim dt_impianto As DataTable
             ' Loads plants for the checked category rather than for the vehicle's selected system.
             dt_impianto = generale.get_impianto_codicemotoresistema(variabili.id_selezionaauto_codicemotore, variabili.id_categoria_ticket)
             Dim row As DataRow
@@ -450,11 +450,11 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub comboBox_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs)
-        Dim c As New ComboBox
+        Dim c As ComboBox
         c = sender
 
-        Dim dt As New DataTable
-        Dim dv As New DataView
+        Dim dt As DataTable
+        Dim dv As DataView
 
         ' Clearing the filter first means the new filter replaces the old one rather than
         ' depending on it.
@@ -503,7 +503,7 @@ Partial Public Class MainForm
         End Select
         li_elencoschede.DataSource = variabili.dt_elencoschede
         If variabili.tipo_servizio = generale.tipo_servizio.ANOMALIE Then
-            Dim dt_impianto As New DataTable
+            Dim dt_impianto As DataTable
             dt_impianto = generale.get_impianto_codicemotoresistema(variabili.id_selezionaauto_codicemotore, variabili.id_Selezionaauto_sistema)
             Dim row As DataRow = dt_impianto.NewRow
             row("id") = 0

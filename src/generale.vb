@@ -35,7 +35,7 @@ Public Class generale
     ''' </summary>
     Public Shared Function trova_identificativo(valore As String, ByRef gv As DataGridView, ByRef lb As Label)
         Dim nome As String = ""
-        Dim dt_identificativi As New DataTable
+        Dim dt_identificativi As DataTable
         dt_identificativi = ds_configurazione.Tables("impianto_identificativi")
 
         For Each item As DataRow In dt_identificativi.Rows
@@ -92,21 +92,21 @@ Public Class generale
     ''' </summary>
     Public Shared Function get_allegati(tipo_scheda As String, id_scheda As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetAllegati(My.Settings.user_id.ToString, My.Settings.password.ToString, tipo_scheda, id_scheda)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_galleria(tipo_scheda As String, id_scheda As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetGalleria(My.Settings.user_id.ToString, My.Settings.password.ToString, tipo_scheda, id_scheda)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_schedabancadati(id_bancadati As String) As DataSet
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ' The credentials sit in a different argument position for each operation, so keep the
         ' order of the service contract.
         ds = ws.Getschedabancadati(id_bancadati, My.Settings.user_id.ToString, My.Settings.password.ToString)
@@ -115,14 +115,14 @@ Public Class generale
     End Function
     Public Shared Function get_schedaanomalia(id_anomalia As String) As DataSet
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Getschedaanomalia(id_anomalia, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds
     End Function
     Public Shared Function get_soluzioneanomalia(id_anomalia As String) As DataSet
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Getsoluzioneanomalia(id_anomalia, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds
@@ -391,7 +391,7 @@ Public Class generale
     ''' priorita only orders commands inside one group.
     ''' </summary>
     Public Shared Function get_costruiscicomandi(id_funzione As String, ds As DataSet) As DataTable
-        Dim dt_comandi As New DataTable
+        Dim dt_comandi As DataTable
         Dim dv_funzioniapprofondite As DataView
         Dim indice_funzione As Integer = 0
         '*************************************************************
@@ -552,7 +552,7 @@ Public Class generale
     ''' extra columns, posizione and coppia, defaulted to the flags passed in.
     ''' </summary>
     Public Shared Function get_costruiscicomandiVales(id_funzione As String, ds As DataSet, coppia As Boolean, posizione As Boolean) As DataTable
-        Dim dt_comandi As New DataTable
+        Dim dt_comandi As DataTable
         Dim dv_funzioniapprofondite As DataView
         Dim indice_funzione As Integer = 0
         '*************************************************************
@@ -837,7 +837,7 @@ Public Class generale
     ''' found rows. Example: "41 0c\r\n" with a row "41 0C" gives "".
     ''' </summary>
     Public Shared Function pulisci_stringa_risposta(id_comando As String, id_funzione As String, dt_bonifica As DataTable, stringa As String) As String
-        Dim dv_bonifica As New DataView
+        Dim dv_bonifica As DataView
         dt_bonifica.DefaultView.RowFilter = "comando=" & id_comando & " and funzione=" & id_funzione
         dv_bonifica = dt_bonifica.DefaultView
 
@@ -1470,14 +1470,14 @@ Public Class generale
     End Function
     Public Shared Function get_bancadaticategoria() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetCategoriabancadati(My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_sistemicategoria() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetCategoriasistemi(My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
@@ -1486,28 +1486,28 @@ Public Class generale
 
     Public Shared Function get_marche(tipo_veicolo As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetMarca(tipo_veicolo, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_marche_funzioni(tipo_veicolo As String, id_strumento As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetMarca_funzioni_strumento(tipo_veicolo, My.Settings.user_id.ToString, My.Settings.password.ToString, id_strumento)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_modelli(marca As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetModelli(marca, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_modelli_funzioni(marca As String, id_strumento As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetModelli_funzioni_strumento(marca, My.Settings.user_id.ToString, My.Settings.password.ToString, id_strumento)
         ws.Close()
         Return ds.Tables(0)
@@ -1515,42 +1515,42 @@ Public Class generale
 
     Public Shared Function get_bancadati(id_marca As String, id_modello As String, id_motorizzazione As String, id_codicemotore As String, id_categoria As Integer, id_sistema As String, id_impianto As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetBancadati(id_marca, id_modello, id_motorizzazione, id_codicemotore, id_categoria, id_sistema, id_impianto, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_anomalie(id_marca As String, id_modello As String, id_motorizzazione As String, id_codicemotore As String, id_sistema As String, id_impianto As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetAnomalie(id_marca, id_modello, id_motorizzazione, id_codicemotore, id_sistema, id_impianto, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_motorizzazioni(modello As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetMotorizzazioni(modello, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_motorizzazioni_funzioni(modello As String, id_strumento As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetMotorizzazioni_funzioni_strumento(modello, My.Settings.user_id.ToString, My.Settings.password.ToString, id_strumento)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_codicemotore(marca As String, modello As String, motorizzazione As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetCodiceMotore(marca, modello, motorizzazione, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_codicemotore_funzioni(marca As String, modello As String, motorizzazione As String, id_Strumento As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetCodiceMotore_funzioni_strumento(marca, modello, motorizzazione, My.Settings.user_id.ToString, My.Settings.password.ToString, id_Strumento)
         ws.Close()
         Return ds.Tables(0)
@@ -1559,56 +1559,56 @@ Public Class generale
     End Function
     Public Shared Function get_sistema() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetSistema(My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_sistema_funzioni() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetSistema_funzioni(My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_sistema_codicemotore_funzioni(codicemotore As String, id_strumento As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetSistema_codicemotore_funzioni_strumento(codicemotore, My.Settings.user_id.ToString, My.Settings.password.ToString, id_strumento)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_impianto(codicemotore As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetImpianti(codicemotore, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_impianto_codicemotoresistema(codicemotore As String, sistema As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetImpianti_codicemotoresistema(codicemotore, sistema, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_impianto_funzioni(codicemotore As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetImpianti_funzioni(codicemotore, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_impianto_codicemotoresistema_funzioni(codicemotore As String, sistema As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetImpianti_codicemotoresistema_funzioni(codicemotore, sistema, My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_connettore(id_strumento As String, id_impianto As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.GetConnettore(My.Settings.user_id.ToString, My.Settings.password.ToString, id_strumento, id_impianto)
         ws.Close()
         Return ds.Tables(0)
@@ -1622,14 +1622,14 @@ Public Class generale
     End Function
     Public Shared Function get_categoriaprodotti() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Get_carrello_categorieprodotti(My.Settings.user_id.ToString, My.Settings.password.ToString)
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_prodotti(id_categoria As String) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Get_carrello_prodotti(My.Settings.user_id.ToString, My.Settings.password.ToString, id_categoria)
         ws.Close()
         Return ds.Tables(0)
@@ -2073,7 +2073,7 @@ Public Class generale
     ''' table, sends it, and keeps only the answer of the table just added.
     ''' </summary>
     Public Shared Sub button_Funzione_Click(sender As Object, e As EventArgs)
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         Dim dt_comandi_risposta As New DataTable
         Dim ds_comandi As New DataSet
         bt_sender = CType(sender, Button)
@@ -2185,14 +2185,14 @@ Public Class generale
         controlla_funzioneacquisto(newbutton, tx_id, panel)
     End Function
     Public Shared Sub button_addONOFF_Click(sender As Object, e As EventArgs)
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         bt_sender = CType(sender, Button)
         simulazione_addvalorebyte(dt_ripetitivi, get_funzionefromfunzionebase(bt_sender.Name.ToString.Replace("btadd_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
 
         Scrivi_log(Current_log, get_nomefunzione(bt_sender.Name.ToString.Replace("btadd_", "")) & "ADD  ---------------------------------", "SIMULAZIONE - ATTIVATO PULSANTE")
     End Sub
     Public Shared Sub button_removeONOFF_Click(sender As Object, e As EventArgs)
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         bt_sender = CType(sender, Button)
         simulazione_removevalorebyte(dt_ripetitivi, get_funzionefromfunzionebase(bt_sender.Name.ToString.Replace("btremove_", ""), ds_configurazione.Tables("rel_funzione_funzionebase")))
         Scrivi_log(Current_log, get_nomefunzione(bt_sender.Name.ToString.Replace("btremove_", "")) & "REMOVE  ---------------------------------", "SIMULAZIONE - DISATTIVA PULSANTE")
@@ -2203,7 +2203,7 @@ Public Class generale
     ''' takes bytes 2 and 3 together as one value.
     ''' </summary>
     Public Shared Sub simulazione_addvalorebyte(ByRef dt_ripetitivi As DataTable, id_funzione As String)
-        Dim dt_ripetitivi_regolatori As New DataView
+        Dim dt_ripetitivi_regolatori As DataView
         ' This filter stays on dt_ripetitivi.DefaultView afterwards. Any code reading that view
         ' later sees only these regulation rows.
         dt_ripetitivi.DefaultView.RowFilter = "regolazione=1 and funzione=" & id_funzione
@@ -2268,7 +2268,7 @@ Public Class generale
     ''' difference is that the step passed to ValoreHexAdd is prefixed with "-".
     ''' </summary>
     Public Shared Sub simulazione_removevalorebyte(ByRef dt_ripetitivi As DataTable, id_funzione As String)
-        Dim dt_ripetitivi_regolatori As New DataView
+        Dim dt_ripetitivi_regolatori As DataView
         dt_ripetitivi.DefaultView.RowFilter = "regolazione=1 and funzione=" & id_funzione
         dt_ripetitivi_regolatori = dt_ripetitivi.DefaultView
         Dim valore_byte_current As String
@@ -2325,7 +2325,7 @@ Public Class generale
     ''' choose between the real and the simulated command.
     ''' </summary>
     Public Shared Sub button_FunzioneONOFF_Click(sender As Object, e As EventArgs)
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         bt_sender = CType(sender, Button)
         Dim id_funzione As String = get_funzionefromfunzionebase(bt_sender.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
         If check_funzioneattiva(bt_sender.Name) Then
@@ -2539,7 +2539,7 @@ Public Class generale
     ''' </summary>
     Public Shared Sub attivaregolazione(sender As Object, ByVal regolazione As Boolean)
         Dim newbuttonadd As New Button
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         Dim newbuttonremove As New Button
         bt_sender = CType(sender, Button)
         'SE è un potenziamtoreì
@@ -2580,7 +2580,7 @@ Public Class generale
     End Sub
     Public Shared Sub disattivaregolazione(ByVal sender As Object, ByVal regolazione As Boolean)
         Dim newbuttonadd As New Button
-        Dim bt_sender As New Button
+        Dim bt_sender As Button
         Dim newbuttonremove As New Button
         Dim nomefunzione As String
         bt_sender = CType(sender, Button)
@@ -2628,19 +2628,19 @@ Public Class generale
         controlla_funzioneacquisto(newtext_parametro, tx_id, panel)
     End Function
     Public Shared Sub txt_mousedoubleclick(sender As Object, e As EventArgs)
-        Dim current_txt As New TextBox
+        Dim current_txt As TextBox
         current_txt = sender
         debug_id_funzione = get_funzionefromfunzionebase(current_txt.Name, ds_configurazione.Tables("rel_funzione_funzionebase"))
 
     End Sub
     Public Shared Sub txt_mousehover(sender As Object, e As EventArgs)
-        Dim current_txt As New TextBox
+        Dim current_txt As TextBox
         current_txt = sender
         current_txt.ForeColor = Color.Red
 
     End Sub
     Public Shared Sub txt_mouseleave(sender As Object, e As EventArgs)
-        Dim current_txt As New TextBox
+        Dim current_txt As TextBox
         current_txt = sender
         current_txt.ForeColor = Color.Black
 
@@ -2748,14 +2748,14 @@ Public Class generale
     End Function
     Public Shared Function get_provincia() As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Getprovincia()
         ws.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_comune(id_provincia) As DataTable
         Dim ws As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = ws.Getcomune(id_provincia)
         ws.Close()
         Return ds.Tables(0)

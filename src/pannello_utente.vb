@@ -5,7 +5,7 @@
 Public Class pannello_utente
     Public Shared Function get_pannelloutente_datianagrafici() As DataTable
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_Datianagrafici(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         ' Only the first table is passed on, and a reply with no tables throws here.
@@ -13,21 +13,21 @@ Public Class pannello_utente
     End Function
     Public Shared Function get_pannelloutente_coupon() As DataTable
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_coupon(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_pannelloutente_servizi() As DataTable
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_servizi(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         Return ds.Tables(0)
     End Function
     Public Shared Function get_pannelloutente_strumenti() As DataTable
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_strumenti(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         Return ds.Tables(0)
@@ -35,7 +35,7 @@ Public Class pannello_utente
 
     Public Shared Function get_pannelloutente_fatture() As DataSet
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_fatture(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         ' The whole DataSet is returned, so callers see every table the service sends.
@@ -44,7 +44,7 @@ Public Class pannello_utente
 
     Public Shared Function get_pannelloutente_ordini() As DataSet
         Dim sc As New ServiceReference1.ServiceClient
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = sc.Getpannelloutente_ordini(My.Settings.user_id.ToString(), My.Settings.password.ToString())
         sc.Close()
         Return ds
