@@ -283,14 +283,14 @@ Partial Public Class MainForm
                             id_selezionaauto_codicemotore, _
                             CInt(id_categoria_ticket), _
                             dp_ticket_impianto.SelectedValue, _
-                            tx_pannelloticket_telaio.Text.ToString, _
-                            tx_pannelloticket_datiimmatricolazione.Text.ToString, _
+                            tx_pannelloticket_telaio.Text, _
+                            tx_pannelloticket_datiimmatricolazione.Text, _
                             nome_categoria_ticket, _
                             "", _
                             If(dt_fileticket.Rows.Count = 1, dt_fileticket.Rows(0)("nomefile"), Nothing), _
                             If(dt_fileticket.Rows.Count = 1, Convertfile(dt_fileticket.Rows(0)("path_orig")), Nothing), _
                             "", _
-                            tx_pannelloticket_descrizioneprobelma.Text.ToString & tabella_errori, _
+                            tx_pannelloticket_descrizioneprobelma.Text & tabella_errori, _
                             My.Settings.id_utente.ToString, _
                             tx_pannelloticket_targa.Text.Trim, _
                             TextBox3.Text.Trim, _

@@ -161,7 +161,7 @@ Partial Public Class MainForm
       Dim nomefile As String = System.IO.Path.GetFileName(filename)
       Dim info As New System.IO.FileInfo(filename)
       Dim lunghezza As Long = info.Length
-      Dim dimensione_mb As Double = Convert.ToDouble(info.Length / 1000000.0)
+      Dim dimensione_mb As Double = info.Length / 1000000.0
       Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read)
       Dim br As New System.IO.BinaryReader(fs)
       ' The caller caps files at 10,000,000 bytes, so CInt of the length fits in an Integer here.
@@ -171,7 +171,7 @@ Partial Public Class MainForm
       fs.Dispose()
       risultato = dati
     Catch ex As Exception
-      MessageBox.Show(ex.Message.ToString, "Upload Error")
+      MessageBox.Show(ex.Message, "Upload Error")
     End Try
 
     Return risultato
@@ -184,7 +184,7 @@ Partial Public Class MainForm
       vista = New DataView
       ' The filter is set on the table's shared DefaultView and stays in force for any other code
       ' reading that view after this click.
-      variabili.ds_configurazione.Tables("impianto_identificativi").DefaultView.RowFilter = "id=" & CStr(variabili.id_identificativo_impianto)
+      variabili.ds_configurazione.Tables("impianto_identificativi").DefaultView.RowFilter = "id=" & variabili.id_identificativo_impianto
       vista = variabili.ds_configurazione.Tables("impianto_identificativi").DefaultView
       ' When several rows carry a non-blank description, the last one wins. With none, the browser
       ' keeps its previous page, but the panel still opens.

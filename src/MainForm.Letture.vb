@@ -55,7 +55,7 @@ Partial Public Class MainForm
                 debug_funzione = debug_id_funzione
                 dt_ris_attuatori = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
             Catch ex As Exception
-                debug_funzione = ex.Message.ToString
+                debug_funzione = ex.Message
 
             End Try
         Next
@@ -219,7 +219,7 @@ Partial Public Class MainForm
 
                 Catch ex As Exception
 
-                    text_box_vales.Text = ex.Message.ToString
+                    text_box_vales.Text = ex.Message
 
                 End Try
 
@@ -410,7 +410,7 @@ Partial Public Class MainForm
             SerialPort1.Open()
             ' The port is closed and reopened for every background command and is left closed
             ' after the tick. Replace strips the echoed command text from the reply.
-            background_risposta = sendObdRequest(dr_row("comando").ToString(), SerialPort1, False, dr_row("timeout").ToString, dr_row("timeout_char").ToString()).ToString.Replace(dr_row("comando").ToString, "")
+            background_risposta = sendObdRequest(dr_row("comando").ToString(), SerialPort1, False, dr_row("timeout").ToString, dr_row("timeout_char").ToString()).Replace(dr_row("comando").ToString, "")
             generale.Scrivi_log(Current_log, vbTab & dr_row("comando") & vbTab & background_risposta, "BACKGROUND")
             SerialPort1.Close()
 
@@ -454,7 +454,7 @@ Partial Public Class MainForm
 
                     Try
 
-                        risposta_str_current = sendObdRequest(dr_riga("comando").ToString(), SerialPort1, True, dr_riga("timeout").ToString, dr_riga("timeout_char").ToString()).ToString.Replace(dr_riga("comando").ToString, "")
+                        risposta_str_current = sendObdRequest(dr_riga("comando").ToString(), SerialPort1, True, dr_riga("timeout").ToString, dr_riga("timeout_char").ToString()).Replace(dr_riga("comando").ToString, "")
                         generale.Scrivi_log(Current_log, get_nomefunzione(dr_riga("funzione")) & vbTab & dr_riga("comando") & vbTab & risposta_str_current & vbTab, "PARAMETRI")
 
                         risposta_pulita_current = pulisci_stringa_risposta(dr_riga("comando_id"), dr_riga("funzione"), ds_configurazione.Tables("funzioni_comandi_bonifica"), risposta_str_current)
@@ -488,7 +488,7 @@ Partial Public Class MainForm
 
                     debug_id_funzione = dr_current("funzione").ToString
 
-                    risposta_str_current = sendObdRequest(dr_current("comando").ToString(), SerialPort1, False, dr_current("timeout").ToString, dr_current("timeout_char").ToString()).ToString.Replace(dr_current("comando").ToString, "")
+                    risposta_str_current = sendObdRequest(dr_current("comando").ToString(), SerialPort1, False, dr_current("timeout").ToString, dr_current("timeout_char").ToString()).Replace(dr_current("comando").ToString, "")
                     risposta_pulita_current = pulisci_stringa_risposta(dr_current("comando_id"), dr_current("funzione"), ds_configurazione.Tables("funzioni_comandi_bonifica"), risposta_str_current)
 
                     ' Rules are applied only to rows flagged regolazione or regolazione_char. For
@@ -515,7 +515,7 @@ Partial Public Class MainForm
                     Dim textbox_current As New TextBox
                     Dim label_current As New Label
 
-                    risposta_str_current = sendObdRequest(dr_current("comando").ToString(), SerialPort1, True, dr_current("timeout").ToString, dr_current("timeout_char").ToString()).ToString.Replace(dr_current("comando").ToString, "")
+                    risposta_str_current = sendObdRequest(dr_current("comando").ToString(), SerialPort1, True, dr_current("timeout").ToString, dr_current("timeout_char").ToString()).Replace(dr_current("comando").ToString, "")
 
                     generale.Scrivi_log(Current_log, get_nomefunzione(dr_current("funzione")) & vbTab & dr_current("comando") & vbTab & risposta_str_current & vbTab, "VALES")
                     risposta_pulita_current = pulisci_stringa_risposta(dr_current("comando_id"), dr_current("funzione"), ds_configurazione.Tables("funzioni_comandi_bonifica"), risposta_str_current)

@@ -36,7 +36,7 @@ Partial Public Class MainForm
                 ' Only the caption becomes "INFO ECU". The name keeps "IDENTIFICAZIONE", and
                 ' clickpagina accepts both.
                 newButton.Text = If(row("nomepagina").ToString = "IDENTIFICAZIONE", "INFO ECU", row("nomepagina").ToString)
-                newButton.Width = setWidth(newButton.Text.ToString)
+                newButton.Width = setWidth(newButton.Text)
                 AddHandler newButton.Click, AddressOf clickpagina
                 pn_pagine_pulsanti.Controls.Add(newButton)
             Next
@@ -141,7 +141,7 @@ Partial Public Class MainForm
                 End If
             Catch ex As Exception
                 ' On any failure the exception text becomes the value shown for that function.
-                comando = ex.Message.ToString
+                comando = ex.Message
             End Try
             'trova il valore corrispondenfte nella rispostae lo pianta nella riga corrispondente alla funzione.
             dt_funzione_incorso.Rows.Find(get_funzioneTofunzionebase(riga("funzione").ToString, ds_configurazione.Tables("rel_funzione_funzionebase")))("valore") = comando
@@ -331,7 +331,7 @@ Partial Public Class MainForm
                 id_funzione = debug_id_funzione
                 dtrisposta = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
             Catch ex As Exception
-                id_funzione = ex.Message.ToString
+                id_funzione = ex.Message
             End Try
 
         Next
@@ -385,7 +385,7 @@ Partial Public Class MainForm
 
                 dtrisposta = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
             Catch ex As Exception
-                id_funzione = ex.Message.ToString
+                id_funzione = ex.Message
             End Try
 
         Next

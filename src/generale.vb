@@ -754,7 +754,7 @@ Public Class generale
                             risposta = ""
                         Else
                             ' The echoed command text is removed so that only the reply remains.
-                            risposta = serial.ReadExisting.ToString.Replace(row_comando("comando"), "").Replace(row_comando("comando"), " ")
+                            risposta = serial.ReadExisting.Replace(row_comando("comando"), "").Replace(row_comando("comando"), " ")
                         End If
 
                         ' risposta_combinata is reset only when the method is entered. Every
@@ -779,7 +779,7 @@ Public Class generale
                 Catch eccezione As Exception
                     ' A failed row becomes an answer row holding the exception message, with
                     ' combina_risposta False. Later rows still run.
-                    ds_risposta = inserisci_risposta(ds_risposta, eccezione.Message.ToString, row_comando("comando"), row_comando("id"), False)
+                    ds_risposta = inserisci_risposta(ds_risposta, eccezione.Message, row_comando("comando"), row_comando("id"), False)
                 End Try
             Next
 
@@ -1675,8 +1675,8 @@ Public Class generale
                     s.BaudRate = velocita_ports(i).ToString
                     s.Open()
                     s.WriteLine("ATH1" & vbCrLf)
-                    Thread.Sleep("500")
-                    data = s.ReadExisting.ToString.Replace("ATH1", "").Replace(">", "")
+                    Thread.Sleep(500)
+                    data = s.ReadExisting.Replace("ATH1", "").Replace(">", "")
 
                     If data.ToString.ToUpper.Trim = "OK" Then
                         My.Settings.seriale_porta = p
@@ -2048,13 +2048,13 @@ Public Class generale
     Public Shared Function AddNewButton(ByVal label As String, ByVal tx_id As String, ByRef panel As FlowLayoutPanel, location As Point) As Button
 
         Dim NewButton = New Button()
-        NewButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
-        NewButton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
+        NewButton.BackColor = System.Drawing.Color.FromArgb(159, 202, 197)
+        NewButton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(159, 202, 197)
         NewButton.FlatAppearance.BorderSize = 0
-        NewButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
-        NewButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
+        NewButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
+        NewButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
         NewButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        NewButton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        NewButton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
         NewButton.ForeColor = System.Drawing.Color.White
         NewButton.Name = tx_id
         NewButton.Size = New System.Drawing.Size(141, 38)
@@ -2122,7 +2122,7 @@ Public Class generale
                 ' Catch turns that into messaggio_errore.
                 row_comando = dt_comandi_risposta.AsEnumerable.Last
             Catch ex As Exception
-                messaggio_errore = ex.Message.ToString
+                messaggio_errore = ex.Message
             End Try
 
 
@@ -2142,13 +2142,13 @@ Public Class generale
     Public Shared Function AddNewButton_strumento(ByVal label As String, ByVal tx_id As String, ByRef panel As FlowLayoutPanel, location As Point) As Button
 
         Dim NewButton = New Button()
-        NewButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
-        NewButton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
+        NewButton.BackColor = System.Drawing.Color.FromArgb(159, 202, 197)
+        NewButton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(159, 202, 197)
         NewButton.FlatAppearance.BorderSize = 0
-        NewButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
-        NewButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
+        NewButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
+        NewButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
         NewButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        NewButton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        NewButton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
         NewButton.ForeColor = System.Drawing.Color.White
         NewButton.Name = tx_id
         NewButton.Size = New System.Drawing.Size(141, 38)
@@ -2167,13 +2167,13 @@ Public Class generale
     Public Shared Function AddNewButtonOnOff(label As String, tx_id As String, regolazione As Boolean, ByRef panel As Panel, location As Point) As TextBox
         Dim newbutton = New Button()
 
-        newbutton.BackColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
-        newbutton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(159, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(197, Byte), Integer))
+        newbutton.BackColor = System.Drawing.Color.FromArgb(159, 202, 197)
+        newbutton.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(159, 202, 197)
         newbutton.FlatAppearance.BorderSize = 0
-        newbutton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
-        newbutton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(118, Byte), Integer), CType(CType(201, Byte), Integer), CType(CType(161, Byte), Integer))
+        newbutton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
+        newbutton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(118, 201, 161)
         newbutton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        newbutton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        newbutton.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
         newbutton.ForeColor = System.Drawing.Color.White
         newbutton.Size = New System.Drawing.Size(141, 38)
         newbutton.Text = label
@@ -2387,7 +2387,7 @@ Public Class generale
                 'invio comandi e salvo le risposte dentro il datatable
                 dt_comandi_risposta = invia_comandi(MainForm.SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
             Catch ex As Exception
-                messaggio_errore = ex.Message.ToString
+                messaggio_errore = ex.Message
             End Try
         End If
 
@@ -2549,7 +2549,7 @@ Public Class generale
         If regolazione And checkfunzione_regolatore(get_funzionefromfunzionebase(nomefunzione, ds_configurazione.Tables("rel_funzione_funzionebase")), ds_configurazione.Tables("funzioni_comandi")) Then
 
 
-            newbuttonadd.Font = New System.Drawing.Font("Segoe Condensed", 14.26415!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            newbuttonadd.Font = New System.Drawing.Font("Segoe Condensed", 14.26415!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
             ' A FlowLayoutPanel arranges its children itself, so these Location values do not
             ' decide placement there.
             newbuttonadd.Location = New System.Drawing.Point(bt_sender.Left + bt_sender.Width, bt_sender.Top)
@@ -2559,7 +2559,7 @@ Public Class generale
             newbuttonadd.UseVisualStyleBackColor = True
             AddHandler newbuttonadd.Click, AddressOf button_addONOFF_Click
 
-            newbuttonremove.Font = New System.Drawing.Font("Segoe Condensed", 14.26415!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            newbuttonremove.Font = New System.Drawing.Font("Segoe Condensed", 14.26415!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
             newbuttonremove.Location = New System.Drawing.Point(bt_sender.Left + bt_sender.Width, newbuttonadd.Top + 30)
             newbuttonremove.Name = "btremove_" & nomefunzione
             newbuttonremove.Size = New System.Drawing.Size(44, 32)
@@ -2567,7 +2567,7 @@ Public Class generale
             newbuttonremove.UseVisualStyleBackColor = True
             AddHandler newbuttonremove.Click, AddressOf button_removeONOFF_Click
 
-            newtextbox_parametro.Font = New System.Drawing.Font("Segoe UI", 28.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            newtextbox_parametro.Font = New System.Drawing.Font("Segoe UI", 28.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
             newtextbox_parametro.Location = New System.Drawing.Point(newbuttonadd.Location.X + newbuttonadd.Width, newbuttonadd.Top)
             newtextbox_parametro.Name = "txtreg_" & nomefunzione
             newtextbox_parametro.Size = New System.Drawing.Size(186, 62)
@@ -2612,7 +2612,7 @@ Public Class generale
         newtext_parametro.Font = New System.Drawing.Font("Segoe UI", 12, FontStyle.Bold)
         newlabel_parametro.Font = New System.Drawing.Font("Segoe UI", 12, FontStyle.Bold)
         newlabel_parametro.Left = newtext_parametro.Left + newtext_parametro.Width + 50
-        newlabel_parametro.ForeColor = System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(18, Byte), Integer), CType(CType(33, Byte), Integer))
+        newlabel_parametro.ForeColor = System.Drawing.Color.FromArgb(169, 18, 33)
         newlabel_parametro.Text = label
         newlabel_parametro.Name = "lb_" & tx_id.ToString
         newlabel_parametro.AutoSize = True
@@ -2800,7 +2800,7 @@ Public Class generale
             Dim fname As String = Path.GetFileName(filename)
             Dim finfo As IO.FileInfo = New IO.FileInfo(filename)
             Dim fsize As Long = finfo.Length
-            Dim Size_MB As Double = Convert.ToDouble(finfo.Length / 1000000)
+            Dim Size_MB As Double = finfo.Length / 1000000
             Dim fstream As FileStream = New FileStream(filename, FileMode.Open, FileAccess.Read)
             Dim reader As BinaryReader = New BinaryReader(fstream)
             file_image = reader.ReadBytes(fsize)
@@ -2808,7 +2808,7 @@ Public Class generale
             fstream.Close()
             fstream.Dispose()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString, "Upload Error")
+            MessageBox.Show(ex.Message, "Upload Error")
         End Try
         Return file_image
     End Function

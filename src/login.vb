@@ -5,7 +5,7 @@ Public Class login
 
             Dim utenti As DataTable
             utenti = New DataTable
-            If generale.verifica_utente(tx_login_iduser.Text.ToString.Trim, tx_login_password.Text.ToString) Then
+            If generale.verifica_utente(tx_login_iduser.Text.Trim, tx_login_password.Text) Then
 
                 My.MySettings.Default.user_id = tx_login_iduser.Text
                 My.MySettings.Default.password = tx_login_password.Text

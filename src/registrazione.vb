@@ -140,7 +140,7 @@ Public Class registrazione
             msgerrore = msgerrore & "Errore - Lunghezza password minima 8 caratteri" & Chr(13) & Chr(10)
         End If
         ' Compared as typed, as the password is sent: a space in one field only is a mismatch.
-        If tx_registrazione_password.Text.ToString <> tx_registrazione_ripetipassword.Text.ToString Then
+        If tx_registrazione_password.Text <> tx_registrazione_ripetipassword.Text Then
             isError = True
             msgerrore = msgerrore & "Errore - I campi password non combaciano" & Chr(13) & Chr(10)
         End If
