@@ -63,12 +63,12 @@ Partial Public Class MainForm
         ' The header row reports index -1 and has no bound item.
         If e.RowIndex < 0 Then Exit Sub
 
-        Dim dg_obj As DataRowView = gv_carrellao_listaprodotti.Rows(e.RowIndex).DataBoundItem
+        Dim drv As DataRowView = gv_carrellao_listaprodotti.Rows(e.RowIndex).DataBoundItem
 
         ' Column 3 is the add-to-cart column, and each double-click adds a quantity of 1.
         If e.ColumnIndex = 3 Then
 
-            aggiungi_prodotto_Carrello(dg_obj("id"), dg_obj("titolo"), dg_obj("codice_prodotto"), 1, dg_obj("prezzo"))
+            aggiungi_prodotto_Carrello(drv("id"), drv("titolo"), drv("codice_prodotto"), 1, drv("prezzo"))
 
 
             ' The cart button is shown with the item count only while the cart is non-empty.
@@ -151,19 +151,19 @@ Partial Public Class MainForm
 
         If e.RowIndex < 0 Then Exit Sub
 
-        Dim dg_obj As DataRowView = gv_pannellotciket_elencofile.Rows(e.RowIndex).DataBoundItem
+        Dim drv As DataRowView = gv_pannellotciket_elencofile.Rows(e.RowIndex).DataBoundItem
 
         ' Column 0 is the delete column; double-clicks on other columns do nothing.
         If e.ColumnIndex = 0 Then
 
-            Dim Msg As MsgBoxResult = MsgBox("Sei sicuro di voler eliminare il file " & dg_obj("nomefile").ToString & " ?", vbYesNoCancel, "Avviso")
+            Dim Msg As MsgBoxResult = MsgBox("Sei sicuro di voler eliminare il file " & drv("nomefile").ToString & " ?", vbYesNoCancel, "Avviso")
 
             ' Only Yes deletes; No and Cancel both keep the file.
             Select Case Msg
                 Case MsgBoxResult.Yes
 
                     ' Rows.Find needs dt_fileticket to have a primary key on id.
-                    dt_fileticket.Rows.Find(dg_obj("id")).Delete()
+                    dt_fileticket.Rows.Find(drv("id")).Delete()
                     gv_pannellotciket_elencofile.DataSource = dt_fileticket
                 Case MsgBoxResult.Cancel
             End Select

@@ -133,7 +133,7 @@ Partial Public Class MainForm
     ''' Shared method that reaches the panels through the MainForm default instance. Every entry in
     ''' the list must be a Panel, or the assignment inside the loop throws InvalidCastException.
     ''' </summary>
-    Public Shared Sub set_panel_navigazione(form_attiva As tipo_panel)
+    Public Shared Sub set_panel_navigazione(panel_attivo As tipo_panel)
         Dim controls As New List(Of Control)
         controls.Add(MainForm.pn_main)
         controls.Add(MainForm.pn_selezione_strumento)
@@ -159,8 +159,8 @@ Partial Public Class MainForm
         Call attiva_loading()
         ' This must be set before the Select. The loaders called below, and the back button, read
         ' panel_current.
-        variabili.panel_current = form_attiva
-        Select Case form_attiva
+        variabili.panel_current = panel_attivo
+        Select Case panel_attivo
             Case tipo_panel.SELEZIONA_MAIN
                 MainForm.pn_main.Visible = True
             Case tipo_panel.SELEZIONA_STRUMENTO

@@ -119,9 +119,9 @@ Partial Public Class MainForm
         ' Form functions are sent first. Only the reply of the last one stays in dt_rispostaform,
         ' which applica_regole receives later.
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "identificazione=1"
-        For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
+        For Each riga_form As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
             'copia la funzione dalla tabella delle configurazioni al datatable temporaneo
-            ds_comandi.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+            ds_comandi.Tables.Add(get_costruiscicomandi(riga_form("funzione"), ds_configurazione))
             ' Tables.Count - 1 is the table added on the line above.
             dt_rispostaform = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
         Next
@@ -210,9 +210,9 @@ Partial Public Class MainForm
         ' Bound before the loop, so each value shows as soon as it is written.
         gv_listaparametri.DataSource = dt_funzione_incorso
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "Parametri=1"
-        For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
+        For Each riga_form As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
             'copia la funzione dalla tabella delle configurazioni al datatable temporaneo
-            dsparametri.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+            dsparametri.Tables.Add(get_costruiscicomandi(riga_form("funzione"), ds_configurazione))
             dt_rispostaform = invia_comandi(SerialPort1, dsparametri.Tables(dsparametri.Tables.Count - 1))
         Next
         ' A failing command or an empty reply shows an error for its parameter only; the others
@@ -252,19 +252,19 @@ Partial Public Class MainForm
         Dim dt_funzioni_errori As DataTable = ds_configurazione.Tables("funzioni_errori")
         Dim id_elimina_errori As String = "0"
         pn_pannelloerrori_pulsanti.Controls.Clear()
-        For Each roww As DataRow In dt_funzioni_errori.Rows
-            AddNewButton(roww("nome_funzionebase"), roww("funzione_base"), pn_pannelloerrori_pulsanti, Me.Location)
+        For Each riga_errore As DataRow In dt_funzioni_errori.Rows
+            AddNewButton(riga_errore("nome_funzionebase"), riga_errore("funzione_base"), pn_pannelloerrori_pulsanti, Me.Location)
             ' Only the last row with output "3" is kept as the function that reads and clears
             ' errors.
-            If roww("output").ToString = "3" Then
-                id_elimina_errori = roww("funzione")
+            If riga_errore("output").ToString = "3" Then
+                id_elimina_errori = riga_errore("funzione")
             End If
 
         Next
         'ESTRAZIONE FUNZIONI FORM ERRORI E CANCELLAZIONE ERRORI
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "errori=1"
-        For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
-            dsECU_Cancella_errori.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+        For Each riga_form As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
+            dsECU_Cancella_errori.Tables.Add(get_costruiscicomandi(riga_form("funzione"), ds_configurazione))
             dtimpostativalori = invia_comandi(SerialPort1, dsECU_Cancella_errori.Tables(dsECU_Cancella_errori.Tables.Count - 1))
         Next
         If id_elimina_errori.ToString <> "0" Then
@@ -318,9 +318,9 @@ Partial Public Class MainForm
         ' Cleared so the previous page's repeating commands are not merged in below.
         dt_ripetitivi.Reset()
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "Simulazione=1"
-        For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
+        For Each riga_form As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
             'copia la funzione dalla tabella delle configurazioni al datatable temporaneo
-            ds_comandi.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+            ds_comandi.Tables.Add(get_costruiscicomandi(riga_form("funzione"), ds_configurazione))
             dt_rispostaform = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
         Next
         'avvia la simulazione
@@ -373,9 +373,9 @@ Partial Public Class MainForm
 
         ds_comandi.Tables.Clear()
         ds_configurazione.Tables("funzioni_form").DefaultView.RowFilter = "pagina=" & id_pagina
-        For Each roww As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
+        For Each riga_form As DataRow In ds_configurazione.Tables("funzioni_form").DefaultView.ToTable.Rows
             'copia la funzione dalla tabella delle configurazioni al datatable temporaneo
-            ds_comandi.Tables.Add(get_costruiscicomandi(roww("funzione"), ds_configurazione))
+            ds_comandi.Tables.Add(get_costruiscicomandi(riga_form("funzione"), ds_configurazione))
             dt_rispostaform = invia_comandi(SerialPort1, ds_comandi.Tables(ds_comandi.Tables.Count - 1))
         Next
         For Each riga As DataRow In ds_configurazione.Tables("funzioni_configurazioni").Rows

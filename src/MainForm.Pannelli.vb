@@ -433,18 +433,18 @@ Partial Public Class MainForm
                 bt_displayscheda_allegati.Visible = False
             End If
 
-            Dim LinkLabelStartTest As New LinkLabel
+            Dim link_allegato As New LinkLabel
             Dim myFont As New Font("Arial", "12")
             Dim startLocationX As Integer = 0
             For i As Integer = 0 To variabili.dt_allegati.Rows.Count - 1
-                LinkLabelStartTest = New LinkLabel
-                LinkLabelStartTest.Font = myFont
-                LinkLabelStartTest.Width = TextRenderer.MeasureText(variabili.dt_allegati.Rows(i)("file_nomefile").ToString, myFont).Width + 10
-                LinkLabelStartTest.Text = variabili.dt_allegati.Rows(i)("file_nomefile").ToString
+                link_allegato = New LinkLabel
+                link_allegato.Font = myFont
+                link_allegato.Width = TextRenderer.MeasureText(variabili.dt_allegati.Rows(i)("file_nomefile").ToString, myFont).Width + 10
+                link_allegato.Text = variabili.dt_allegati.Rows(i)("file_nomefile").ToString
                 ' Labels sit side by side with a 10 px gap. A text measuring 80 px gets width 90,
                 ' so the next label starts at X 100.
-                LinkLabelStartTest.Location = New Point(startLocationX, LinkLabelStartTest.Location.Y)
-                startLocationX += LinkLabelStartTest.Width + 10
+                link_allegato.Location = New Point(startLocationX, link_allegato.Location.Y)
+                startLocationX += link_allegato.Width + 10
             Next
         End If
     End Sub

@@ -898,7 +898,7 @@ Public Class generale
     ''' applies the formula for parametro, and applies it again for simulazione. With both flags set
     ''' the formula runs twice in sequence.
     ''' </summary>
-    Public Shared Function applica_regole(risposta As String, ds_configuraizone As DataSet, id_funzione As String, id_comando As String, risposta_originale As String, ds_comandi As DataSet, dt_comandiripetitivi As DataTable, dt_risposta As DataTable, dt_rispostaform As DataTable) As String
+    Public Shared Function applica_regole(risposta As String, ds_configurazione As DataSet, id_funzione As String, id_comando As String, risposta_originale As String, ds_comandi As DataSet, dt_comandiripetitivi As DataTable, dt_risposta As DataTable, dt_rispostaform As DataTable) As String
         Dim dt_comandi As DataTable
         Dim dt_primaryKey As DataTable
         Dim dt_regole_stato As DataTable
@@ -911,10 +911,10 @@ Public Class generale
         dt_primaryKey.Columns.Add("nome")
         dt_primaryKey.Columns.Add("risultato")
 
-        dt_regole_stato = ds_configuraizone.Tables("funzioni_regole_stato")
-        dt_regole_combinazione = ds_configuraizone.Tables("funzioni_regole_combinazione")
+        dt_regole_stato = ds_configurazione.Tables("funzioni_regole_stato")
+        dt_regole_combinazione = ds_configurazione.Tables("funzioni_regole_combinazione")
 
-        dt_comandi = ds_configuraizone.Tables("funzioni_comandi_regole")
+        dt_comandi = ds_configurazione.Tables("funzioni_comandi_regole")
         dt_comandi.DefaultView.RowFilter = "id_funzione=" & id_funzione
         For Each row_comando As DataRow In dt_comandi.DefaultView.ToTable.Rows
             risposta_comando = ""

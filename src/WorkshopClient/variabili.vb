@@ -14,7 +14,7 @@ Public Class variabili
     Public Shared dt_rispostaform As New DataTable
     Public Shared dt_strumenti As New DataTable
     Public Shared dt_funzione_incorso As New DataTable
-    Public Shared dt_funzoini_attive As New DataTable
+    Public Shared dt_funzioni_attive As New DataTable
     Public Shared dt_allegati As New DataTable
     Public Shared dt_fileticket As New DataTable
     Public Shared timeout_background As Integer = 0
